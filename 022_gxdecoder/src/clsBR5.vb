@@ -1,0 +1,34 @@
+Imports System.Security
+Imports System.IO
+Imports Un4seen.Bass
+''' <summary>
+''' Scrambles or restores a file by inverting every byte. The operation is its own inverse, for
+''' example 0x41 becomes 0xBE and back.
+''' </summary>
+Public Class clsBR5
+    Public strSourceFile As String
+    Public strDestFile As String
+
+    Public Function InvertByteByByte() As Boolean
+        Dim strFilei As FileStream = New FileStream(Me.strSourceFile, FileMode.Open)
+        ' Create overwrites any existing destination file.
+        Dim strFileo As FileStream = New FileStream(Me.strDestFile, FileMode.Create)
+        Dim StartPos As Long = 1
+        Dim readb As Byte
+        ' Runs exactly Length times, one byte each. An empty source gives an empty output.
+        For i As Long = StartPos To strFilei.Length
+            readb = strFilei.ReadByte
+            readb = 255 - readb
+            strFileo.WriteByte(readb)
+        Next
+        strFilei.Close()
+        strFileo.Close()
+    End Function
+
+
+    Public Function CreateWavFromWma(ByVal strSourceFile As String, ByVal strDestFile As String) As Boolean
+
+    End Function
+
+
+End Class
