@@ -7,17 +7,15 @@ started=()
 stop() { for p in "${started[@]}"; do kill "$p" 2>/dev/null; done; }
 trap stop EXIT
 dotnet build AddIns.sln -nologo -v q || { echo "0 passed, 1 failed"; exit 1; }
-if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & started+=($!)
-  export DISPLAY=:99
-  sleep 1
-fi
+run=()
+[ -n "${DISPLAY:-}" ] || run=(xvfb-run -a -s "-screen 0 1280x1024x24")
 if [ -f bin/StubServer.exe ]; then
-  mono bin/StubServer.exe 8089 >/dev/null 2>&1 & started+=($!)
-  export http_proxy=http://127.0.0.1:8089/
+  port=${STUB_PORT:-8089}
+  mono bin/StubServer.exe $port >/dev/null 2>&1 & started+=($!)
+  export http_proxy=http://127.0.0.1:$port/
   sleep 1
 fi
-mono bin/xunit.console.exe bin/Tests.dll -appdomains denied -noshadow -parallel none -xml bin/test-results.xml "$@"
+"${run[@]}" mono bin/xunit.console.exe bin/Tests.dll -appdomains denied -noshadow -parallel none -xml bin/test-results.xml "$@"
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
