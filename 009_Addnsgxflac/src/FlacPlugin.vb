@@ -121,7 +121,7 @@ Public Class FlacPlugin
     ''' Maps an index from 1 to 19 onto bitrates from 32 up to 640. Any other index leaves the
     ''' default return value of 0.
     ''' </summary>
-    Public Function GetBitrate(ByVal m As Integer) As Long Implements Interfaces.IPlugin.GetBitrate
+    Public Function GetBitrate(ByVal m As Integer) As Long
         Select Case m
             Case 1
                 GetBitrate = 32
