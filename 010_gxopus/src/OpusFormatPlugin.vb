@@ -108,7 +108,7 @@ Ende:
                 sRule += " --downmix-mono "
             End If
 
-            If .downmix_stereo = -1 Then
+            If .downmix_stereo <> 0 Then
                 sRule += " --downmix-stereo "
             End If
 
