@@ -18,7 +18,7 @@ Public Class WavPackPlugin
             Return "PelraVex Transcoder WavPack AddIn"
         End Get
     End Property
-    Property strSourceFile() As String Implements AddIns.Interfaces.IPlugin.Sourcefile
+    Property strSourceFile() As String Implements AddIns.Interfaces.IPlugin.strSourceFile
         Get
             Return sFile
         End Get
@@ -27,7 +27,7 @@ Public Class WavPackPlugin
         End Set
     End Property
 
-    Property strDestinationFile() As String Implements AddIns.Interfaces.IPlugin.DestinationFile
+    Property strDestinationFile() As String Implements AddIns.Interfaces.IPlugin.strDestinationFile
         Get
             Return dFile
         End Get
@@ -84,17 +84,17 @@ err_processfile:
     End Function
 
 
-    Public Function GetSuffix() As String
+    Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix
         Return "wv"
     End Function
 
-    Public Sub ShowConfig()
+    Public Sub ShowConfig() Implements AddIns.Interfaces.IPlugin.ShowConfig
         ' Show is non-modal and returns before the window closes.
         Dim confi As New config
         confi.Show()
     End Sub
 
-    Public Sub About()
+    Public Sub About() Implements AddIns.Interfaces.IPlugin.About
         Dim temp As String
 
         temp = "PelraVex Transcoder WavPack Addin" & vbLf
@@ -104,7 +104,7 @@ err_processfile:
         MsgBox(temp, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "About")
     End Sub
 
-    Public Function GetFormatLong() As String
+    Public Function GetFormatLong() As String Implements AddIns.Interfaces.IPlugin.GetFormatLong
         Return ("WavPack Lossless Codec (WV)")
     End Function
     ''' <summary>
