@@ -155,7 +155,6 @@ Partial Class config
         Me.numMaxBitrate.Name = "numMaxBitrate"
         Me.numMaxBitrate.Size = New System.Drawing.Size(100, 22)
         Me.numMaxBitrate.TabIndex = 3
-        Me.numMaxBitrate.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.numMaxBitrate.Value = New Decimal(New Integer() {256, 0, 0, 0})
         '
         'Label3
@@ -175,7 +174,6 @@ Partial Class config
         Me.numMinBitrate.Name = "numMinBitrate"
         Me.numMinBitrate.Size = New System.Drawing.Size(100, 22)
         Me.numMinBitrate.TabIndex = 1
-        Me.numMinBitrate.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.numMinBitrate.Value = New Decimal(New Integer() {64, 0, 0, 0})
         '
         'Label2
@@ -207,7 +205,6 @@ Partial Class config
         Me.numBitrate.Name = "numBitrate"
         Me.numBitrate.Size = New System.Drawing.Size(100, 22)
         Me.numBitrate.TabIndex = 1
-        Me.numBitrate.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.numBitrate.Value = New Decimal(New Integer() {128, 0, 0, 0})
         '
         'Label5

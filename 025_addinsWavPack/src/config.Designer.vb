@@ -153,7 +153,6 @@ Partial Class config
         Me.numKbps.Name = "numKbps"
         Me.numKbps.Size = New System.Drawing.Size(100, 22)
         Me.numKbps.TabIndex = 1
-        Me.numKbps.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.numKbps.Value = New Decimal(New Integer() {4500, 0, 0, 0})
         '
         'Label2
