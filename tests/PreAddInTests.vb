@@ -1,0 +1,76 @@
+Public Class IniReaderTests
+
+    <Fact>
+    Sub WriteINIParaChangesOneKeyAndKeepsTheOthers()
+        Dim file As String = Scratch("test.ini")
+        IO.File.WriteAllLines(file, {"[a]", "x=1", "y=2", "[b]", "x=3"})
+        Dim ini As New gx_iniReader.iniReader
+        Assert.Equal(2, ini.ReadINIPara("a", "y", file))
+        ini.WriteINIPara("a", "x", 7, file)
+        ini.WriteINIPara("b", "z", 9, file)
+        Assert.Equal(7, ini.ReadINIPara("a", "x", file))
+        Assert.Equal(2, ini.ReadINIPara("a", "y", file))
+        Assert.Equal(3, ini.ReadINIPara("b", "x", file))
+        Assert.Equal(9, ini.ReadINIPara("b", "z", file))
+    End Sub
+
+End Class
+
+Public Class PreConfigTests
+
+    <Fact>
+    Sub WaveGainConfigLoadsAndSavesItsIniFile()
+        Dim file As String = Path.Combine(BinDir, "Tools", "wavegain.ini")
+        Dim ini As New gx_iniReader.iniReader
+        For Each k As String In {"clipping", "gaintype", "6dblimiter"}
+            ini.WriteINIPara("wavegain", k, 1, file)
+        Next
+        ini.WriteINIPara("wavegain", "dither", 2, file)
+        ini.WriteINIPara("wavegain", "extragain", 25, file)
+        Using f As New AddIns.teldeLix.config
+            f.Show()
+            Assert.True(CType(Ctl(f, "optDither2"), RadioButton).Checked)
+            Assert.True(CType(Ctl(f, "chkClipping"), CheckBox).Checked)
+            Assert.True(CType(Ctl(f, "optGainTypeAlbum"), RadioButton).Checked)
+            Assert.True(CType(Ctl(f, "chk6DBHardLimiter"), CheckBox).Checked)
+            Assert.Equal(2.5D, CType(Ctl(f, "numExtraGain"), NumericUpDown).Value)
+            CType(Ctl(f, "optDither0"), RadioButton).Checked = True
+            CType(Ctl(f, "chkClipping"), CheckBox).Checked = False
+            CType(Ctl(f, "optGainTypeTrack"), RadioButton).Checked = True
+            CType(Ctl(f, "chk6DBHardLimiter"), CheckBox).Checked = False
+            CType(Ctl(f, "numExtraGain"), NumericUpDown).Value = 0
+            CType(Ctl(f, "BtnSave"), Button).PerformClick()
+        End Using
+        For Each k As String In {"dither", "clipping", "gaintype", "extragain", "6dblimiter"}
+            Assert.Equal(0, ini.ReadINIPara("wavegain", k, file))
+        Next
+        Using f As New AddIns.teldeLix.config
+            f.Show()
+            CType(Ctl(f, "optDither3"), RadioButton).Checked = True
+            CType(Ctl(f, "btnCancel"), Button).PerformClick()
+        End Using
+        Assert.Equal(0, ini.ReadINIPara("wavegain", "dither", file))
+    End Sub
+
+    <Fact>
+    Sub NormalizerConfigLoadsAndSavesItsIniFile()
+        Dim file As String = Path.Combine(BinDir, "Tools", "normalize.ini")
+        Dim ini As New gx_iniReader.iniReader
+        ini.WriteINIPara("normalize", "percent", 40, file)
+        Using f As New addin.gx_normalizer.config
+            f.Show()
+            Assert.Equal(40, CType(Ctl(f, "sldrPercent"), TrackBar).Value)
+            Assert.Equal("40", Ctl(f, "lblPercent").Text)
+            CType(Ctl(f, "sldrPercent"), TrackBar).Value = 100
+            CType(Ctl(f, "BtnSave"), Button).PerformClick()
+        End Using
+        Assert.Equal(100, ini.ReadINIPara("normalize", "percent", file))
+        Using f As New addin.gx_normalizer.config
+            f.Show()
+            CType(Ctl(f, "sldrPercent"), TrackBar).Value = 10
+            CType(Ctl(f, "btnCancel"), Button).PerformClick()
+        End Using
+        Assert.Equal(100, ini.ReadINIPara("normalize", "percent", file))
+    End Sub
+
+End Class
