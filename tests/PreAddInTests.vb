@@ -16,6 +16,56 @@ Public Class IniReaderTests
 
 End Class
 
+Public Class PreProcessTests
+
+    Shared Function Peak(ByVal file As String) As Double
+        Dim line As String = Run("sox", """" & file & """ -n stat").Split(ControlChars.Lf).First(Function(l) l.StartsWith("Maximum amplitude"))
+        Return Double.Parse(line.Split(":"c)(1), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    <Fact>
+    Sub WaveGainRaisesAQuietWavAndPassesTheGainType()
+        Dim wav As String = MakeWav("quiet-wg.wav", 1, -30)
+        Dim before As Double = Peak(wav)
+        Dim addin As AddIns.Interfaces.IPrePlugin = New AddIns.teldeLix.WaveGainPlugin
+        addin.strSourceFile = wav
+        addin.strDestinationFile = wav
+        Assert.True(addin.processFile())
+        Assert.True(Peak(wav) > before * 4)
+        ' A tool that records its arguments shows which gain type the INI file selects.
+        Dim tool As String = Path.Combine(BinDir, "Tools", "wavegain.exe")
+        Dim ini As String = Path.Combine(BinDir, "Tools", "wavegain.ini")
+        Dim saved As Byte() = File.ReadAllBytes(tool)
+        Try
+            File.WriteAllText(tool, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & wav & ".args""" & vbLf)
+            Dim gain As New gx_iniReader.iniReader
+            gain.WriteINIPara("wavegain", "gaintype", 1, ini)
+            addin.processFile()
+            Assert.Contains(" -a ", File.ReadAllText(wav & ".args"))
+            gain.WriteINIPara("wavegain", "gaintype", 0, ini)
+            addin.processFile()
+            Assert.Contains(" -r ", File.ReadAllText(wav & ".args"))
+        Finally
+            File.WriteAllBytes(tool, saved)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub NormalizerScalesThePeakToThePercent()
+        Dim wav As String = MakeWav("norm.wav")
+        Dim ini As String = Path.Combine(BinDir, "Tools", "normalize.ini")
+        Dim addin As AddIns.Interfaces.IPrePlugin = New addin.gx_normalizer.WavNormalizerPlugin
+        addin.strSourceFile = wav
+        addin.strDestinationFile = wav
+        For Each percent As Integer In {50, 100}
+            Call New gx_iniReader.iniReader().WriteINIPara("normalize", "percent", percent, ini)
+            Assert.True(addin.processFile())
+            Assert.Equal(percent / 100, Peak(wav), 2)
+        Next
+    End Sub
+
+End Class
+
 Public Class PreConfigTests
 
     <Fact>
