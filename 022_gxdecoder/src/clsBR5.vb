@@ -27,7 +27,7 @@ Public Class clsBR5
 
 
     Public Function CreateWavFromWma(ByVal strSourceFile As String, ByVal strDestFile As String) As Boolean
-
+        Return New clsDecoder().initDecoder(strSourceFile, strDestFile)
     End Function
 
 

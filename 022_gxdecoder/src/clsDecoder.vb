@@ -327,7 +327,7 @@ ExitLoop:
     Public Function GetDecoderSupportedFormats() As String
         Dim strFormats As String
         strFormats = ".mp3,.mp2,.mp1,.wav,.aiff,.ogg,.flac,.mpc,.mpp,.mp+,.ofr,.ofs,.tta,.wv,.mp4,.aac,.m4a,.mov"
-        strFormats = strFormats & ",.ape,.apl,.spx,.la,.cda,.shn,.pac,.als,.rka,.tak,.br5,.br4,.br3"
+        strFormats = strFormats & ",.ape,.apl,.spx,.la,.cda,.shn,.pac,.als,.rka,.tak,.br5,.br4,.br3,.ac3,.wma,.wmv,.opus"
         Return strFormats
     End Function
 End Class

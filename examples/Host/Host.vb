@@ -11,7 +11,7 @@ Module Host
 
     Function Main(ByVal args() As String) As Integer
         If args.Length = 0 Then
-            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | kernel")
+            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | decode SOURCE DESTINATION.wav | kernel")
             Return 2
         End If
         Select Case args(0)
@@ -49,6 +49,10 @@ Module Host
                 For Each addin As Object In LoadAddIns(args(1))
                     addin.About()
                 Next
+            Case "decode"
+                Dim dec As New gx_decoder.Decoder With {.srcFile = args(1), .desFile = args(2)}
+                AddHandler dec.fProgress, Sub(p) Console.WriteLine("progress: " & p)
+                Console.WriteLine(dec.processFile())
             Case "kernel"
                 Dim k As gxKernelBox.Kernel.KernelInterface = (New gxKernelBox.Kernel).GetKernelInfo()
                 For Each f As FieldInfo In k.GetType().GetFields()
