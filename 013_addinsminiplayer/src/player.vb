@@ -182,6 +182,7 @@ Public Class player
     Bass.BASS_Stop()
     Bass.BASS_Free()
 
+    Timer1.Enabled = False
     prgFile.Value = 0
 
   End Sub
@@ -264,7 +265,7 @@ Public Class player
   Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
 
     If isPaused Then
-      Bass.BASS_ChannelPlay(strm, True)
+      Bass.BASS_ChannelPlay(strm, False)
       isPaused = False
     Else
       Bass.BASS_ChannelPause(strm)

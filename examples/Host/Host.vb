@@ -11,7 +11,7 @@ Module Host
 
     Function Main(ByVal args() As String) As Integer
         If args.Length = 0 Then
-            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | decode SOURCE DESTINATION.wav | kernel")
+            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | decode SOURCE DESTINATION.wav | play FILE ... | kernel")
             Return 2
         End If
         Select Case args(0)
@@ -53,6 +53,14 @@ Module Host
                 Dim dec As New gx_decoder.Decoder With {.srcFile = args(1), .desFile = args(2)}
                 AddHandler dec.fProgress, Sub(p) Console.WriteLine("progress: " & p)
                 Console.WriteLine(dec.processFile())
+            Case "play"
+                Dim pl As New addins.mini_player.player
+                Dim lv As ListView = CType(pl.Controls.Find("lvFiles", True)(0), ListView)
+                For i As Integer = 1 To args.Length - 1
+                    lv.Items.Add(args(i))
+                Next
+                lv.Items(0).Selected = True
+                Application.Run(pl)
             Case "kernel"
                 Dim k As gxKernelBox.Kernel.KernelInterface = (New gxKernelBox.Kernel).GetKernelInfo()
                 For Each f As FieldInfo In k.GetType().GetFields()
