@@ -139,7 +139,7 @@ processFileErr:
             End If
 
             If My.Settings.MP3_ABR = True Then
-                codeString = codeString & " --abr " & My.Settings.MP3_CBRBitrate & " "
+                codeString = codeString & " --abr " & My.Settings.MP3_ABRBitrate & " "
             End If
         End If
         Return codeString
