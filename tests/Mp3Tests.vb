@@ -28,8 +28,9 @@ Public Class Mp3Tests
     <Fact>
     Sub ConfigLoadsAndSavesItsSettings()
         Dim s As ApplicationSettingsBase = SettingsOf(GetType(AddIns.Mp3.config))
-        s("MP3_VBR") = False
-        s("MP3_CBR") = True
+        For Each m As String In {"MP3_VBR", "MP3_CBR", "MP3_ABR", "MP3_Preset"}
+            s(m) = (m = "MP3_CBR")
+        Next
         s("MP3_CBRBitrate") = "192"
         s("MP3_ABRBitrate") = 96
         s("MP3_Channels") = 1
