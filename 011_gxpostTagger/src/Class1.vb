@@ -16,7 +16,7 @@ Public Class Class1
     Dim __Artist, __Album, __Title, __Year, __Track As String
 
 
-    Public Property _Year As String
+    Public Property _Year As String Implements IPostPlugin._Year
         Get
             Return (__Year)
         End Get
@@ -25,7 +25,7 @@ Public Class Class1
         End Set
     End Property
 
-    Public Property _Track As String
+    Public Property _Track As String Implements IPostPlugin._Track
         Get
             Return __Track
         End Get
@@ -34,7 +34,7 @@ Public Class Class1
         End Set
     End Property
 
-    Public Property _Title As String
+    Public Property _Title As String Implements IPostPlugin._Title
         Get
             Return __Title
         End Get
@@ -42,7 +42,7 @@ Public Class Class1
             __Title = value
         End Set
     End Property
-    Public Property _Album As String
+    Public Property _Album As String Implements IPostPlugin._Album
         Get
             Return __Album
         End Get
@@ -51,7 +51,7 @@ Public Class Class1
         End Set
     End Property
 
-    Public Property _Artist As String
+    Public Property _Artist As String Implements IPostPlugin._Artist
         Get
             Return __Artist
         End Get
@@ -64,11 +64,11 @@ Public Class Class1
         objHost = Host
     End Sub
 
-    Public Function TypeOfAddIn() As String Implements AddIns.Interfaces.IAddIn.TypeOfAddIn
+    Public Function TypeOfAddIn() As String Implements AddIns.Interfaces.IPostPlugin.TypeOfAddIn
         Return "post"
     End Function
 
-    Public ReadOnly Property Name As String Implements AddIns.Interfaces.IAddIn.Name
+    Public ReadOnly Property Name As String Implements AddIns.Interfaces.IPostPlugin.Name
         Get
             Return "Postprocessor Tagger"
         End Get
@@ -110,7 +110,7 @@ Public Class Class1
                 ' 0 to 999999999. For example, 0.5 gives gxT500000000.jpg. The temp folder must
                 ' already exist, or Save throws and no art is embedded.
                 Dim lRandom As Int64 = Rnd(1) * 1000000000
-                _Filepath = My.Application.Info.DirectoryPath & "\temp\gxT" & lRandom & ".jpg"
+                _Filepath = IO.Path.Combine(My.Application.Info.DirectoryPath, "temp", "gxT" & lRandom & ".jpg")
 
                 strArtWorkUrl = GetArtWork(_Artist, _Album, My.Settings.API_Key)
 
@@ -205,18 +205,18 @@ Public Class Class1
     End Function
 
 
-    Public Function GetSuffix() As String Implements AddIns.Interfaces.IAddIn.GetSuffix
+    Public Function GetSuffix() As String Implements AddIns.Interfaces.IPostPlugin.GetSuffix
         Return "Process ID Tags, Cover Art"
     End Function
 
-    Public Sub ShowConfig() Implements AddIns.Interfaces.IAddIn.ShowConfig
+    Public Sub ShowConfig() Implements AddIns.Interfaces.IPostPlugin.ShowConfig
 
         Dim f As New config
         f.Show()
 
     End Sub
 
-    Public Sub About() Implements AddIns.Interfaces.IAddIn.About
+    Public Sub About() Implements AddIns.Interfaces.IPostPlugin.About
 
         Dim strText As String
 

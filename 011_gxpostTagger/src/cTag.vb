@@ -182,7 +182,7 @@ Public Class cTag
                             APETag.Tag.Year = CUInt(sTag.Year)
                             APETag.Save()
                         Case ".mp4", ".m4a", ".m4b"
-                            Dim MP4Tag As TagLib.Aac.File = TagLib.File.Create(strFileName)
+                            Dim MP4Tag As TagLib.Mpeg4.File = TagLib.File.Create(strFileName)
                             MP4Tag.Tag.Album = sTag.Album
                             MP4Tag.Tag.Performers = New String() {sTag.Artist}
                             MP4Tag.Tag.Comment = sTag.Comment
