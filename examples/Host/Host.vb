@@ -54,6 +54,22 @@ Module Host
                 For Each f As FieldInfo In k.GetType().GetFields()
                     Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(k)))
                 Next
+            Case "tags"
+                Dim t As New gx_postTagger.cTag
+                t.readTag(args(1))
+                If args.Length > 2 Then
+                    Dim tag As ValueType = t.sTag
+                    For Each a As String In args.Skip(2)
+                        Dim kv() As String = a.Split(New Char() {"="c}, 2)
+                        tag.GetType().GetField(kv(0), BindingFlags.IgnoreCase Or BindingFlags.Public Or BindingFlags.Instance).SetValue(tag, kv(1))
+                    Next
+                    t.sTag = tag
+                    Console.WriteLine("saveTag: " & t.saveTag(args(1)))
+                    t.readTag(args(1))
+                End If
+                For Each f As FieldInfo In t.sTag.GetType().GetFields()
+                    Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(t.sTag)))
+                Next
             Case Else
                 Console.WriteLine("unknown command: " & args(0))
                 Return 2
