@@ -1,4 +1,3 @@
-Imports AddIns.Interfaces.ICoverArt
 Imports System.IO
 Imports System.Net
 Imports System.Xml
@@ -10,7 +9,10 @@ Public Class Class1
     Dim ai As AddIns.Interfaces.ICoverArt.AlbumInfo
 
     Public Sub About() Implements AddIns.Interfaces.ICoverArt.About
+        Dim msg As String = "Cover Art Addin " & GetProvider() & vbLf
+        msg = msg & "Version " & GetType(Class1).Assembly.GetName().Version.ToString() & vbLf
 
+        MsgBox(msg, MsgBoxStyle.Information, "About")
     End Sub
 
     Public Function GetProvider() As String Implements AddIns.Interfaces.ICoverArt.GetProvider

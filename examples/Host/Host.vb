@@ -54,6 +54,17 @@ Module Host
                 For Each f As FieldInfo In k.GetType().GetFields()
                     Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(k)))
                 Next
+            Case "cover"
+                For Each addin As Object In LoadAddIns(args(1))
+                    Dim ai As New ICoverArt.AlbumInfo With {.Artist = args(2), .Album = args(3)}
+                    ai = addin.GetAlbumArt(ai)
+                    If ai.img Is Nothing Then
+                        Console.WriteLine("no cover found for " & args(2) & " - " & args(3))
+                    Else
+                        ai.img.Save(args(4), Drawing.Imaging.ImageFormat.Jpeg)
+                        Console.WriteLine("saved " & args(4) & " (" & ai.Artist & " - " & ai.Album & ")")
+                    End If
+                Next
             Case "tags"
                 Dim t As New gx_postTagger.cTag
                 t.readTag(args(1))
