@@ -66,6 +66,33 @@ Module Host
                 For Each f As FieldInfo In k.GetType().GetFields()
                     Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(k)))
                 Next
+            Case "cover"
+                For Each addin As Object In LoadAddIns(args(1))
+                    Dim ai As New ICoverArt.AlbumInfo With {.Artist = args(2), .Album = args(3)}
+                    ai = addin.GetAlbumArt(ai)
+                    If ai.img Is Nothing Then
+                        Console.WriteLine("no cover found for " & args(2) & " - " & args(3))
+                    Else
+                        ai.img.Save(args(4), Drawing.Imaging.ImageFormat.Jpeg)
+                        Console.WriteLine("saved " & args(4) & " (" & ai.Artist & " - " & ai.Album & ")")
+                    End If
+                Next
+            Case "tags"
+                Dim t As New gx_postTagger.cTag
+                t.readTag(args(1))
+                If args.Length > 2 Then
+                    Dim tag As ValueType = t.sTag
+                    For Each a As String In args.Skip(2)
+                        Dim kv() As String = a.Split(New Char() {"="c}, 2)
+                        tag.GetType().GetField(kv(0), BindingFlags.IgnoreCase Or BindingFlags.Public Or BindingFlags.Instance).SetValue(tag, kv(1))
+                    Next
+                    t.sTag = tag
+                    Console.WriteLine("saveTag: " & t.saveTag(args(1)))
+                    t.readTag(args(1))
+                End If
+                For Each f As FieldInfo In t.sTag.GetType().GetFields()
+                    Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(t.sTag)))
+                Next
             Case Else
                 Console.WriteLine("unknown command: " & args(0))
                 Return 2
