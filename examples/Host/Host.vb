@@ -11,7 +11,7 @@ Module Host
 
     Function Main(ByVal args() As String) As Integer
         If args.Length = 0 Then
-            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | kernel")
+            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | text LANGUAGE.dll KEY | kernel")
             Return 2
         End If
         Select Case args(0)
@@ -48,6 +48,12 @@ Module Host
             Case "about"
                 For Each addin As Object In LoadAddIns(args(1))
                     addin.About()
+                Next
+            Case "text"
+                For Each addin As Object In LoadAddIns(args(1))
+                    Info(addin)
+                    Dim text As String = CType(addin, ILanguage).GetResource(args(2))
+                    Console.WriteLine(If(text Is Nothing, "no text for " & args(2), args(2) & ": " & text))
                 Next
             Case "kernel"
                 Dim k As gxKernelBox.Kernel.KernelInterface = (New gxKernelBox.Kernel).GetKernelInfo()
