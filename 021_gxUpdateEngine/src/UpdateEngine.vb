@@ -40,7 +40,7 @@ Public Class UpdateEngine
                 ListViewContent.SubItems.Add(Codec.DLLServer)
                 ListViewContent.SubItems.Add(Codec.DLLPath)
                 ListViewContent.SubItems.Add("DLLVersion")
-                ListViewContent.Tag = Codec.DLLPath
+                ListViewContent.Tag = Codec.DLLLPath
                 lvVersion.Items.Add(ListViewContent)
 
                 ' Encoder1-Zeile anlegen
@@ -220,6 +220,7 @@ Public Class UpdateEngine
 
             mwritten.Flush()
             mwritten.Close()
+            WebRes.Close()
             dlBar.Value = 0
 
             Return True 'Download complete

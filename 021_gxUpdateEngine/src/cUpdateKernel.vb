@@ -97,6 +97,7 @@ Public Class cUpdateKernel
 
             fStream.Flush()
             fStream.Close()
+            wResp.Close()
         Catch ex As Exception
 
         End Try
@@ -340,6 +341,15 @@ Public Class cUpdateKernel
         uSetting.SetValue("Shorten", "Encoder4Version", "")
         uSetting.SetValue("Shorten", "Encoder4Path", "")
         uSetting.SetValue("Shorten", "Encoder4LPath", "")
+
+        uSetting.SetValue("TrueAudio", "DLL", "gx_tta.dll")
+        uSetting.SetValue("TrueAudio", "DLLVersion", "2.0.0.1")
+        uSetting.SetValue("TrueAudio", "DLLPath", rServer & "gx_tta.dll")
+        uSetting.SetValue("TrueAudio", "DLLLPath", "\")
+        uSetting.SetValue("TrueAudio", "Encoder", "tta.exe")
+        uSetting.SetValue("TrueAudio", "EncoderVersion", "3.4.1.0")
+        uSetting.SetValue("TrueAudio", "EncoderPath", "\Encoder\")
+        uSetting.SetValue("TrueAudio", "EncoderLPath", rServer & "tta.exe")
 
         uSetting.SetValue("TAK", "DLL", "gx_tak.dll")
         uSetting.SetValue("TAK", "DLLVersion", "3.0.0.0")

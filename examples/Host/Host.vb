@@ -11,7 +11,7 @@ Module Host
 
     Function Main(ByVal args() As String) As Integer
         If args.Length = 0 Then
-            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | text LANGUAGE.dll KEY | kernel")
+            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | text LANGUAGE.dll KEY | kernel | update")
             Return 2
         End If
         Select Case args(0)
@@ -60,6 +60,9 @@ Module Host
                 For Each f As FieldInfo In k.GetType().GetFields()
                     Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(k)))
                 Next
+            Case "update"
+                Call New gx_UpdateEngine.UpdateEngine().Show()
+                RunOpenForms()
             Case Else
                 Console.WriteLine("unknown command: " & args(0))
                 Return 2
