@@ -11,7 +11,7 @@ Module Host
 
     Function Main(ByVal args() As String) As Integer
         If args.Length = 0 Then
-            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | decode SOURCE DESTINATION.wav | play FILE ... | kernel")
+            Console.WriteLine("usage: Host info|process|config|about ADDIN.dll ... | decode SOURCE DESTINATION.wav | play FILE ... | cover COVERART.dll ARTIST ALBUM IMAGE.jpg | tags FILE [field=value ...] | text LANGUAGE.dll KEY | kernel | update")
             Return 2
         End If
         Select Case args(0)
@@ -61,6 +61,12 @@ Module Host
                 Next
                 lv.Items(0).Selected = True
                 Application.Run(pl)
+            Case "text"
+                For Each addin As Object In LoadAddIns(args(1))
+                    Info(addin)
+                    Dim text As String = CType(addin, ILanguage).GetResource(args(2))
+                    Console.WriteLine(If(text Is Nothing, "no text for " & args(2), args(2) & ": " & text))
+                Next
             Case "kernel"
                 Dim k As gxKernelBox.Kernel.KernelInterface = (New gxKernelBox.Kernel).GetKernelInfo()
                 For Each f As FieldInfo In k.GetType().GetFields()
@@ -93,6 +99,9 @@ Module Host
                 For Each f As FieldInfo In t.sTag.GetType().GetFields()
                     Console.WriteLine(f.Name & ": " & Convert.ToString(f.GetValue(t.sTag)))
                 Next
+            Case "update"
+                Call New gx_UpdateEngine.UpdateEngine().Show()
+                RunOpenForms()
             Case Else
                 Console.WriteLine("unknown command: " & args(0))
                 Return 2
