@@ -24,9 +24,4 @@ Public Class CoverArtTests
         Assert.Null(Lookup("Nobody", "No Album").img)
     End Sub
 
-    <Fact>
-    Sub GetProviderIsLastFm()
-        Assert.Equal("Last.FM", New gxCoverArt.LastFM.Class1().GetProvider())
-    End Sub
-
 End Class

@@ -18,16 +18,20 @@ Public Class DecoderTests
     End Sub
 
     <Fact>
-    Sub LossyFilesAndAnInvertedMp3DecodeToTheSourcesLength()
+    Sub LossyFilesAndTheirInvertedFormsDecodeToTheSourcesLength()
         Dim wav As String = MakeWav("dec-src.wav"), mp3 As String = Scratch("dec.mp3"), ogg As String = Scratch("dec.ogg"), br3 As String = Scratch("dec.br3")
+        Dim m4a As String = Scratch("dec.m4a"), br4 As String = Scratch("dec.br4")
         Run("lame", "--quiet """ & wav & """ """ & mp3 & """")
         Run("oggenc", "-Q """ & wav & """ -o """ & ogg & """")
+        Run("ffmpeg", "-v quiet -y -i """ & wav & """ -c:a aac """ & m4a & """")
         File.WriteAllBytes(br3, File.ReadAllBytes(mp3).Select(Function(b) CByte(255 - b)).ToArray())
-        For Each src As String In {mp3, ogg, br3}
-            Assert.True(Decode(src, src & ".wav"))
+        File.WriteAllBytes(br4, File.ReadAllBytes(m4a).Select(Function(b) CByte(255 - b)).ToArray())
+        For Each src As String In {mp3, ogg, br3, m4a, br4}
+            Assert.True(Decode(src, Scratch(Path.GetFileName(src) & ".wav")))
             Assert.InRange(New FileInfo(src & ".wav").Length, 44 + 176400 - 8820, 44 + 176400 + 8820)
         Next
         Assert.Equal(File.ReadAllBytes(mp3 & ".wav"), File.ReadAllBytes(br3 & ".wav"))
+        Assert.Equal(File.ReadAllBytes(m4a & ".wav"), File.ReadAllBytes(br4 & ".wav"))
     End Sub
 
     <Fact>

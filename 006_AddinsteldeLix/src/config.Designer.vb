@@ -252,7 +252,6 @@ Partial Class config
         Me.numExtraGain.ReadOnly = true
         Me.numExtraGain.Size = New System.Drawing.Size(56, 22)
         Me.numExtraGain.TabIndex = 2
-        Me.numExtraGain.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'chk6DBHardLimiter
         '

@@ -226,7 +226,6 @@ Partial Class config
         Me.numTVBR.Name = "numTVBR"
         Me.numTVBR.Size = New System.Drawing.Size(155, 22)
         Me.numTVBR.TabIndex = 0
-        Me.numTVBR.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.numTVBR.Value = New Decimal(New Integer() {64, 0, 0, 0})
         '
         'Label3
@@ -266,7 +265,6 @@ Partial Class config
         Me.numCBR.Name = "numCBR"
         Me.numCBR.Size = New System.Drawing.Size(155, 22)
         Me.numCBR.TabIndex = 2
-        Me.numCBR.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.numCBR.Value = New Decimal(New Integer() {80, 0, 0, 0})
         '
         'groupHEAAC
