@@ -22,6 +22,7 @@ Public Class CoverArtTests
     <Fact>
     Sub GetAlbumArtFindsNoImageForAnUnknownAlbum()
         Assert.Null(Lookup("Nobody", "No Album").img)
+        Assert.Null(Lookup(Nothing, Nothing).img)
     End Sub
 
 End Class

@@ -40,6 +40,24 @@ Public Class DecoderTests
         File.WriteAllText(txt, "no sound")
         Assert.False(Decode(txt, dst))
         Assert.False(File.Exists(dst))
+        ' A damaged file for an external tool.
+        Dim shn As String = Scratch("notes.shn")
+        File.WriteAllText(shn, "no sound")
+        Assert.False(Decode(shn, dst))
+    End Sub
+
+    <Fact>
+    Sub AnUnwritableDestinationGivesFalseAndTheNextDecodeWorks()
+        Dim wav As String = MakeWav("dec-again.wav")
+        Assert.False(Decode(wav, Path.Combine(Scratch("no-such-folder"), "out.wav")))
+        Assert.True(Decode(wav, Scratch("dec-again-out.wav")))
+    End Sub
+
+    <Fact>
+    Sub DecodeCliKeepsPathsWithSpaces()
+        Dim dec As New gx_decoder.clsDecoder With {.InputFileName = MakeWav("dec cli.wav"), .OutputFileName = Scratch("dec cli out.wav")}
+        Assert.True(dec.DecodeCLI(""))
+        Assert.True(File.Exists(dec.OutputFileName))
     End Sub
 
     <Fact>

@@ -43,6 +43,24 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
+    Sub PauseResumesWhereItPausedAndNoSelectionPlaysNothing()
+        Using f As Form = Player(MakeWav("play-pause.wav", 5))
+            Button(f, "ToolStripButton1").PerformClick()
+            Threading.Thread.Sleep(500)
+            Button(f, "btnPause").PerformClick()
+            Dim paused As Long = Un4seen.Bass.Bass.BASS_ChannelGetPosition(Stream(f))
+            Assert.True(paused > 0)
+            Button(f, "btnPause").PerformClick()
+            Assert.True(Un4seen.Bass.Bass.BASS_ChannelGetPosition(Stream(f)) >= paused)
+            CType(Ctl(f, "lvFiles"), ListView).SelectedItems.Clear()
+            For Each b As String In {"ToolStripButton1", "btnNext", "btnPrev"}
+                Button(f, b).PerformClick()
+            Next
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Sub AnUnsupportedFileShowsAnError()
         Dim txt As String = Scratch("play.txt")
         File.WriteAllText(txt, "no sound")

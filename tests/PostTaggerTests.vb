@@ -43,7 +43,7 @@ Public Class PostTaggerTests
         Assert.True(Tagger(mp3, "Nobody", "No Album").processFile())
         Dim tag As TagLib.Tag = TagLib.File.Create(mp3).Tag
         Assert.Empty(tag.Pictures)
-        Assert.Equal("Lyrics not found in database", tag.Lyrics)
+        Assert.Null(tag.Lyrics)
     End Sub
 
     <Fact>
@@ -90,6 +90,27 @@ Public Class PostTaggerTests
         Assert.Equal({"Artist X", "Album Y", "t", "3", "2001"}, {back.sTag.Artist, back.sTag.Album, back.sTag.Title, back.sTag.Track, back.sTag.Year})
         back.sTag.Track = "three"
         Assert.False(back.saveTag(file))
+    End Sub
+
+    <Fact>
+    Sub SaveTagOfAFileTagLibCannotOpenGivesFalse()
+        Dim txt As String = Scratch("ctag.txt")
+        File.WriteAllText(txt, "no sound")
+        Assert.False(New gx_postTagger.cTag().saveTag(txt))
+        Assert.False(New addin.gx_taghelper.tagHelper().saveTag(txt))
+    End Sub
+
+    <Fact>
+    Sub SaveAllImagesKeepsEveryImage()
+        Dim file As String = MakeAudio("ctag-images.mp3", "a", "t")
+        Using front As New Drawing.Bitmap(8, 8), back As New Drawing.Bitmap(16, 16)
+            Dim pics As New List(Of gx_postTagger.cTag.SongPic) From {New gx_postTagger.cTag.SongPic With {.i = front, .type = TagLib.PictureType.FrontCover}, New gx_postTagger.cTag.SongPic With {.i = back, .type = TagLib.PictureType.BackCover}}
+            Assert.True(New gx_postTagger.cTag().SaveAllImages(file, pics))
+            Assert.Equal(New TagLib.PictureType() {TagLib.PictureType.FrontCover, TagLib.PictureType.BackCover}, TagLib.File.Create(file).Tag.Pictures.Select(Function(p) p.Type).ToArray())
+            Dim helperPics As New List(Of addin.gx_taghelper.tagHelper.SongPic) From {New addin.gx_taghelper.tagHelper.SongPic With {.i = back, .type = TagLib.PictureType.BackCover}, New addin.gx_taghelper.tagHelper.SongPic With {.i = front, .type = TagLib.PictureType.FrontCover}}
+            Assert.True(New addin.gx_taghelper.tagHelper().SaveAllImages(file, helperPics))
+            Assert.Equal(New TagLib.PictureType() {TagLib.PictureType.BackCover, TagLib.PictureType.FrontCover}, TagLib.File.Create(file).Tag.Pictures.Select(Function(p) p.Type).ToArray())
+        End Using
     End Sub
 
 End Class

@@ -43,10 +43,13 @@ Public Class PreProcessTests
             addin.processFile()
             Assert.Contains(" -a ", File.ReadAllText(wav & ".args"))
             gain.WriteINIPara("wavegain", "gaintype", 0, ini)
+            gain.WriteINIPara("wavegain", "extragain", 25, ini)
             addin.processFile()
             Assert.Contains(" -r ", File.ReadAllText(wav & ".args"))
+            Assert.Contains(" -g 2.5 ", File.ReadAllText(wav & ".args"))
         Finally
             File.WriteAllBytes(tool, saved)
+            Call New gx_iniReader.iniReader().WriteINIPara("wavegain", "extragain", 0, ini)
         End Try
     End Sub
 

@@ -33,4 +33,20 @@ Public Class StandInTests
         Assert.True(File.Exists(Encode(New addin.gx_shorten.ShortenPlugin, "stand-in shorten")))
     End Sub
 
+    <Theory>
+    <InlineData(GetType(Addins.telletra.Ac3Transcoder))>
+    <InlineData(GetType(Addns.gx_flac.FlacPlugin))>
+    <InlineData(GetType(gx_opus.OpusFormatPlugin))>
+    <InlineData(GetType(AddIns.Mp3.Mp3Transcoder))>
+    <InlineData(GetType(addin.gx_shorten.ShortenPlugin))>
+    <InlineData(GetType(addins.Speex.SpeexEncoderPlugin))>
+    <InlineData(GetType(addin.lanvivex.OggEncoderAddIn))>
+    <InlineData(GetType(addins.WavPack.WavPackPlugin))>
+    Sub AnEncoderThatFailsGivesFalse(ByVal t As Type)
+        Dim addin As AddIns.Interfaces.IPlugin = CType(Activator.CreateInstance(t), AddIns.Interfaces.IPlugin)
+        addin.strSourceFile = Scratch("missing.wav")
+        addin.strDestinationFile = Scratch("missing-out." & addin.GetSuffix())
+        Assert.False(addin.processFile())
+    End Sub
+
 End Class

@@ -38,13 +38,60 @@ Public Class UpdateEngineTests
     End Sub
 
     <Fact>
+    Sub AFailedDownloadKeepsTheRowAndTheLocalVersion()
+        Dim served As String = Path.Combine(BinDir, "server", "updates", "mppenc.exe")
+        File.Move(served, served & ".away")
+        Try
+            Using f As New gx_UpdateEngine.UpdateEngine
+                f.Show()
+                CType(Ctl(f, "btnUpdate"), Button).PerformClick()
+                Dim rows As List(Of ListViewItem) = CType(Ctl(f, "lvVersion"), ListView).Items.Cast(Of ListViewItem)().ToList()
+                Assert.Equal(Drawing.Color.Red, rows.First(Function(r) r.SubItems(1).Text = "mppenc.exe").ForeColor)
+                Assert.Equal(Drawing.Color.Black, rows.First(Function(r) r.SubItems(1).Text = "gx_mpc.dll").ForeColor)
+            End Using
+        Finally
+            File.Move(served & ".away", served)
+        End Try
+        Assert.False(File.Exists(Path.Combine(BinDir, "Encoder", "mppenc.exe")))
+        Assert.Equal("1.16.0.0", New gx_UpdateEngine.cUpdateKernel().getInfo("MPC").EncoderVersion)
+    End Sub
+
+    <Fact>
+    Sub AReplyWithoutContentLengthIsDownloadedWhole()
+        Dim bytes As Byte() = Enumerable.Range(0, 5000).Select(Function(i) CByte(i Mod 251)).ToArray()
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add("http://127.0.0.1:8091/")
+        listener.Start()
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy()
+        Try
+            Dim reply As Threading.Tasks.Task = Threading.Tasks.Task.Run(
+                Sub()
+                    Dim ctx As Net.HttpListenerContext = listener.GetContext()
+                    ctx.Response.SendChunked = True
+                    ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
+                    ctx.Response.Close()
+                End Sub)
+            Dim target As String = Scratch("chunked.dll")
+            Using f As New gx_UpdateEngine.UpdateEngine
+                Assert.True(f.dwlByLink("http://127.0.0.1:8091/chunked.dll", target))
+            End Using
+            reply.Wait()
+            Assert.Equal(bytes, File.ReadAllBytes(target))
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            listener.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Sub UnreachableServerGivesNoLatestVersions()
         File.Delete(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "uesetting.xml"))
         Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1/")
         Try
             Dim k As New gx_UpdateEngine.cUpdateKernel
-            k.GetServerVersion()
+            Assert.False(k.GetServerVersion())
             Dim mpc As gx_UpdateEngine.cUpdateKernel.ueFileInfo = k.getInfo("MPC")
             Assert.Equal("8.0.0.1", mpc.DLLVersion)
             Assert.Equal("", mpc.DLLServer)

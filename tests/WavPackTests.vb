@@ -19,6 +19,18 @@ Public Class WavPackTests
     End Sub
 
     <Fact>
+    Sub AnotherWavPackRunningIsLeftAlone()
+        SettingsOf(GetType(addins.WavPack.config))("WVEnableHybridCompression") = False
+        Dim other As Process = Process.Start(New ProcessStartInfo("wavpack", "-q -y - -o """ & Scratch("wv-other.wv") & """") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        Try
+            Encode("wv-beside")
+            Assert.False(other.WaitForExit(1000))
+        Finally
+            other.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Sub HybridWithCorrectionFileWritesTheWvc()
         Dim s As ApplicationSettingsBase = SettingsOf(GetType(addins.WavPack.config))
         s("WVEnableHybridCompression") = True

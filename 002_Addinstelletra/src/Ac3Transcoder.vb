@@ -44,10 +44,12 @@ Public Class Ac3Transcoder
         Dim AppPath As String = My.Application.Info.DirectoryPath
         ' Both paths are wrapped in double quotes so paths containing spaces reach the encoder as
         ' single arguments.
-        Dim FormName As String = AppPath & "\Encoder\aften\aften.exe " & CreateFlacRules() & " """ & sFile & """ """ & dFile & """"
-        ' Wait is True, so this call blocks until the hidden encoder exits; destFile is complete
-        ' only after it returns.
-        Shell(FormName, AppWinStyle.Hide, True)
+        Dim FormName As String = CreateFlacRules() & " """ & sFile & """ """ & dFile & """"
+        ' This call blocks until the hidden encoder exits; destFile is complete only after it
+        ' returns, and an exit code other than 0 gives False.
+        Dim p As Process = Process.Start(New ProcessStartInfo(AppPath & "\Encoder\aften\aften.exe", FormName) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
+        processFile = (p.ExitCode = 0)
     End Function
 
     Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix

@@ -109,6 +109,8 @@ E1:
 
         ' The dither value goes to the tool exactly as read from the INI file.
         options &= " -d " & lDither & " "
+        ' The extra gain in dB, written with a decimal point whatever the culture.
+        options &= " -g " & eTemp.ToString(Globalization.CultureInfo.InvariantCulture) & " "
 
         ' Only the value 1 turns on -n or -t; any other value leaves them off.
         If lClipping = 1 Then
@@ -178,7 +180,7 @@ E1:
 
         Dim g As Graphics = Graphics.FromImage(bmpScreenCapture)
 
-        g.CopyFromScreen(0, 0, 0, 0, bmpScreenCapture.Size)
+        g.CopyFromScreen(SystemInformation.VirtualScreen.Left, SystemInformation.VirtualScreen.Top, 0, 0, bmpScreenCapture.Size)
 
         g.Dispose()
 
@@ -189,8 +191,9 @@ E1:
     Public Sub SaveBitmapToFile()
 
 
-        Dim b As Bitmap = CaptureScreen()
-        b.Save("c:\convert\screen.png", System.Drawing.Imaging.ImageFormat.Png)
+        Using b As Bitmap = CaptureScreen()
+            b.Save("c:\convert\screen.png", System.Drawing.Imaging.ImageFormat.Png)
+        End Using
     End Sub
 
 #End Region

@@ -149,8 +149,8 @@ Implements IPrePlugin
         Dim gfxScreenshot As Graphics = Graphics.FromImage(bmpScreenshot)
 
         ' Take the screenshot from the upper left corner to the right bottom corner.
-        gfxScreenshot.CopyFromScreen(0, _
-                                    0, _
+        gfxScreenshot.CopyFromScreen(SystemInformation.VirtualScreen.Left, _
+                                    SystemInformation.VirtualScreen.Top, _
                                     0, _
                                     0, _
                                     bmpScreenshot.Size)
@@ -167,9 +167,10 @@ Implements IPrePlugin
     ''' </summary>
     Public Sub SaveBitmapToFile()
         ' Take a screenshot.
-        Dim bmpScreenshot As Bitmap = CaptureScreen()
+        Using bmpScreenshot As Bitmap = CaptureScreen()
 
-        ' Save the screenshot to c:\convert.
-        bmpScreenshot.Save("c:\convert\screen.png", System.Drawing.Imaging.ImageFormat.Png)
+            ' Save the screenshot to c:\convert.
+            bmpScreenshot.Save("c:\convert\screen.png", System.Drawing.Imaging.ImageFormat.Png)
+        End Using
     End Sub
 End Class

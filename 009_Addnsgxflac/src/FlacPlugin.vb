@@ -49,13 +49,14 @@ Public Class FlacPlugin
         Dim AppPath As String = My.Application.Info.DirectoryPath
         ' Paths are wrapped in quote characters so names with spaces stay single arguments; -s
         ' silences the encoder and -f lets it overwrite an existing destination file.
-        AppPath = AppPath & "\Encoder\flac.exe" & " -s -f " & CreateFlacRules() & " " & Chr(34) & sFile & Chr(34) & " -o " & Chr(34) & dFile & Chr(34)
+        Dim Rules As String = " -s -f " & CreateFlacRules() & " " & Chr(34) & sFile & Chr(34) & " -o " & Chr(34) & dFile & Chr(34)
 
         ' Waiting for the encoder to exit means the destination file is complete when processFile
-        ' returns.
-        Shell(AppPath, AppWinStyle.Hide, True)
+        ' returns; an exit code other than 0 gives False.
+        Dim p As Process = Process.Start(New ProcessStartInfo(AppPath & "\Encoder\flac.exe", Rules) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
     End Function
 
     Public Function GetSuffix() As String Implements Interfaces.IPlugin.GetSuffix

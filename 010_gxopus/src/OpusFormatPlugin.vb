@@ -41,17 +41,18 @@ Public Class OpusFormatPlugin
 
 
     Public Function processFile() As Boolean Implements AddIns.Interfaces.IPlugin.processFile
-        ' Any runtime error jumps to Ende, so processFile returns True whether or not the encoder
-        ' ran.
+        ' Any runtime error, such as a missing encoder, jumps to Ende and returns False.
         On Error GoTo Ende
         Dim sDir As String = My.Application.Info.DirectoryPath()
         ' Paths are quoted so names with spaces stay single arguments. The encoder must sit in the
         ' Encoder folder under the application directory.
-        Dim sCmd As String = sDir + "\Encoder\opusenc.exe " + CreateOGGRule() + " """ + sFile + """ """ + dFile + """"
-        ' Wait is True, so this blocks until the encoder exits.
-        Shell(sCmd, AppWinStyle.Hide, True)
+        Dim sCmd As String = CreateOGGRule() + " """ + sFile + """ """ + dFile + """"
+        ' This blocks until the encoder exits; an exit code other than 0 gives False.
+        Dim p As Process = Process.Start(New ProcessStartInfo(sDir + "\Encoder\opusenc.exe", sCmd) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
+        Return p.ExitCode = 0
 Ende:
-        Return True
+        Return False
     End Function
 
     Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix
@@ -90,7 +91,7 @@ Ende:
                 sRule += " --vbr "
             End If
             If .cbr = True Then
-                sRule += " --cvbr "
+                sRule += " --hard-cbr "
             End If
             If .cvbr = True Then
                 sRule += " --cvbr "

@@ -121,7 +121,9 @@ Public Class Class1
                     ' Catch below skips embedding.
                     _cover = GetPicture(strArtWorkUrl)
                     _cover.Save(_Filepath, Drawing.Imaging.ImageFormat.Jpeg)
+                    _cover.Dispose()
                     SaveAlbumArt(_Filepath, sFile)
+                    IO.File.Delete(_Filepath)
 
                 End If
             Catch ex As Exception
@@ -155,8 +157,9 @@ Public Class Class1
                 ' Artist and title come from the tag as saved above, not from the _Artist and
                 ' _Title properties.
                 strLyrics = LyricSearch(oT.sTag.Artist, oT.sTag.Title)
+                ' When no song is found, the tag is left as it was.
+                If strLyrics = "" Then Exit Try
                 f = TagLib.File.Create(sFile)
-                ' When no song is found, the "not found" text is written as the lyrics.
                 f.Tag.Lyrics = strLyrics
                 f.Save()
             Catch ex As Exception
@@ -198,7 +201,7 @@ Public Class Class1
         Else
 
             'not found
-            Return "Lyrics not found in database"
+            Return ""
 
         End If
 
@@ -315,7 +318,7 @@ Public Class Class1
             Dim Frame As New TagLib.Id3v2.AttachedPictureFrame(CType(Cover, TagLib.IPicture))
             'Put a description into the image (optional)
             Frame.MimeType = "image/jpeg"
-            Cover.Description = "Front Cover"
+            Frame.Description = "Front Cover"
             'Set picture frame position, in this case, front cover.  
             Frame.Type = TagLib.PictureType.FrontCover
             'Set a temporary IPicture array, and put our coverart image frame in it.

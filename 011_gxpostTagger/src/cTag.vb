@@ -233,8 +233,7 @@ Public Class cTag
                             RIFFTag.Tag.Year = CUInt(sTag.Year)
                             RIFFTag.Save()
                         Case Else
-                            ' Errors in this branch are swallowed, so unknown extensions always
-                            ' return True even when nothing was written.
+                            ' An unknown extension that TagLib cannot open or save returns False.
                             Try
                                 Dim txtfile As TagLib.File = TagLib.File.Create(strFileName)
                                 txtfile.Tag.Album = sTag.Album
@@ -246,6 +245,7 @@ Public Class cTag
                                 txtfile.Tag.Year = CUInt(sTag.Year)
                                 txtfile.Save()
                             Catch exx As Exception
+                                Return False
                             End Try
                     End Select
                     ' Reached only when the typed branch above finished without an exception.
@@ -267,18 +267,21 @@ Public Class cTag
     End Function
 
     ''' <summary>
-    ''' Opens the file once and writes the pictures to it. Every frame is labelled image/jpeg
-    ''' whatever the image's real format.
+    ''' Opens the file once and writes all the pictures to it. Every image is re-encoded as JPEG,
+    ''' so every frame is labelled image/jpeg.
     ''' </summary>
     Public Function SaveAllImages(ByVal strFile As String, ByVal _Images As List(Of SongPic)) As Boolean
 
         Dim targetMp3 As TagLib.File = TagLib.File.Create(strFile)
+        Dim Artworks As New List(Of TagLib.IPicture)
         For Each _Image In _Images
-            Dim artworkFrame As New TagLib.Id3v2.AttachedPictureFrame(_Image.i)
+            Dim msImage As New IO.MemoryStream()
+            _Image.i.Save(msImage, Drawing.Imaging.ImageFormat.Jpeg)
+            Dim artworkFrame As New TagLib.Id3v2.AttachedPictureFrame(New TagLib.Picture(New TagLib.ByteVector(msImage.ToArray())))
             artworkFrame.MimeType = "image/jpeg"
             artworkFrame.Type = _Image.type
-            Dim Artworks As TagLib.IPicture() = {artworkFrame}
-            targetMp3.Tag.Pictures = Artworks
+            Artworks.Add(artworkFrame)
+            targetMp3.Tag.Pictures = Artworks.ToArray()
             Threading.Thread.Sleep(50)
             targetMp3.Save()
         Next

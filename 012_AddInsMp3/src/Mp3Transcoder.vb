@@ -49,11 +49,12 @@ On Error GoTo processFileErr
         ' Each path is wrapped in double quotes so paths with spaces reach the encoder as one
         ' argument. The encoder must sit in an Encoder folder beside the application. Example:
         ' "...\Encoder\lame.exe" -V 2  -B 320 "in.wav" "out.mp3".
-        Dim RuleString = """" & My.Application.Info.DirectoryPath & "\Encoder\lame.exe"" " & CreateMP3Rule() & " """ & sFile & """ """ & dFile & """"
+        Dim RuleString = CreateMP3Rule() & " """ & sFile & """ """ & dFile & """"
         ' Blocks until the encoder exits, so the destination file is complete before True is
-        ' returned.
-        Shell(RuleString, AppWinStyle.Hide, True)
-        Return True
+        ' returned; an exit code other than 0 gives False.
+        Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath & "\Encoder\lame.exe", RuleString) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
+        Return p.ExitCode = 0
 ' Any error while building or starting the command ends up here and yields False.
 processFileErr:
         MsgBox("Fehler in: processFile: " & Err.Description)

@@ -56,8 +56,9 @@ Public Class player
     Dim myFile As String
     Dim myDevice As Guid
 
-    ' The file comes from the first selected list item, not from myIndex, so an item must be
-    ' selected before this is called.
+    ' The file comes from the first selected list item, not from myIndex; with no item selected
+    ' nothing is played.
+    If Me.lvFiles.SelectedItems.Count = 0 Then Exit Sub
     myFile = Me.lvFiles.SelectedItems.Item(0).Text
     mFile = My.Computer.FileSystem.GetFileInfo(myFile)
     ' Lowercased so the lowercase Case labels below also match names such as "SONG.MP3".
@@ -221,6 +222,7 @@ Public Class player
 
     Dim actIndex As Integer
 
+    If Me.lvFiles.SelectedItems.Count = 0 Then Exit Sub
     actIndex = Me.lvFiles.SelectedItems(0).Index
 
     ' Going back from the first item wraps to the last one.
@@ -242,6 +244,7 @@ Public Class player
 
     Dim actIndex As Integer
 
+    If Me.lvFiles.SelectedItems.Count = 0 Then Exit Sub
     actIndex = Me.lvFiles.SelectedItems(0).Index
 
     ' Going forward from the last item wraps to the first one.

@@ -32,14 +32,15 @@ Public Class ShortenPlugin
     End Property
     Public Function processFile() As Boolean Implements AddIns.Interfaces.IPlugin.processFile
         ' shorten.exe must sit in an Encoder folder under My.Application.Info.DirectoryPath.
-        Dim sTemp As String = My.Application.Info.DirectoryPath + "\Encoder\shorten.exe "
+        Dim sTemp As String = ""
         ' Each path is wrapped in quotes so that paths containing spaces reach the encoder as
         ' single arguments, source first, then destination.
         sTemp += " """ + sFile + """ """ + dFile + """"
-        ' Style 0 hides the encoder window, and Wait=True blocks until the encoder exits, so the
-        ' destination file is finished before this returns.
-        Shell(sTemp, 0, True)
-        Return True
+        ' The encoder window is hidden, and WaitForExit blocks until the encoder exits, so the
+        ' destination file is finished before this returns; an exit code other than 0 gives False.
+        Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath + "\Encoder\shorten.exe", sTemp) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
+        Return p.ExitCode = 0
     End Function
     Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix
         ' The suffix is returned without a leading dot.

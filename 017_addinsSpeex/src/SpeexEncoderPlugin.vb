@@ -46,14 +46,15 @@ Public Class SpeexEncoderPlugin
       Dim strExec As String 
       ' The encoder is found in an Encoder folder beside the application's executable, not via the
       ' current directory or PATH.
-      strExec = My.Application.Info.DirectoryPath + "\Encoder\speexenc.exe "           
+      strExec = ""
       ' Each path is wrapped in double quotes so paths with spaces stay one argument each, e.g.
       ' C:\My Audio\a.wav becomes "C:\My Audio\a.wav".
       strExec += " " + Chr(34) + sFile + Chr(34) + " " + Chr(34) + dFile + Chr(34)
       ' Blocks until the encoder process exits, with its window hidden, so the destination file is
-      ' finished when this returns.
-      Shell(strExec,AppWinStyle.Hide, True)    
-      Return True
+      ' finished when this returns; an exit code other than 0 gives False.
+      Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath + "\Encoder\speexenc.exe", strExec) With {.WindowStyle = ProcessWindowStyle.Hidden})
+      p.WaitForExit()
+      Return p.ExitCode = 0
     End Function
 
     Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix

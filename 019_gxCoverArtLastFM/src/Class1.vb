@@ -27,8 +27,8 @@ Public Class Class1
     Public Function GetAlbumArt(ByVal _AI As AddIns.Interfaces.ICoverArt.AlbumInfo) As AddIns.Interfaces.ICoverArt.AlbumInfo Implements AddIns.Interfaces.ICoverArt.GetAlbumArt
         Dim aURL As String = GetArtWork(_AI.Artist, _AI.Album, My.Settings.APIKey)
         ai.img = GetPicture(aURL)
-        ai.Album = _AI.Album.Replace("&", "and")
-        ai.Artist = _AI.Artist.Replace("&", "and")
+        ai.Album = _AI.Album?.Replace("&", "and")
+        ai.Artist = _AI.Artist?.Replace("&", "and")
         Return ai
     End Function
 
@@ -102,8 +102,8 @@ Public Class Class1
             f = TagLib.File.Create(strFile)
             pic = New TagLib.Picture(imgPath)
             frame = New TagLib.Id3v2.AttachedPictureFrame(pic)
-            frame.MimeType = "image/jpeg"
-            pic.Description = "Front Cover"
+            frame.MimeType = pic.MimeType
+            frame.Description = "Front Cover"
             frame.Type = TagLib.PictureType.FrontCover
             pics = New TagLib.IPicture() {frame}
             f.Tag.Pictures = pics

@@ -43,14 +43,15 @@ Public Class OggEncoderAddIn
         ' Both paths are quoted so spaces in them survive, and the options sit between the encoder
         ' path and the source file. For example, VBR with limits 96 and 192 gives "... oggenc2.exe
         ' -m 96 -M 192  "src.wav" -o "dst.ogg"".
-        Dim cmdLine As String = My.Application.Info.DirectoryPath & "\Encoder\oggenc2.exe " & CreateOGGRule() & " """ & sFile & """ -o """ & dFile & """"
+        Dim cmdLine As String = CreateOGGRule() & " """ & sFile & """ -o """ & dFile & """"
 
-        ' Wait is True, so this blocks until the hidden encoder process exits, and the output is
-        ' finished when the method returns.
-        Shell(cmdLine, AppWinStyle.Hide, True)
+        ' This blocks until the hidden encoder process exits, and the output is finished when the
+        ' method returns.
+        Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath & "\Encoder\oggenc2.exe", cmdLine) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        ''Return the flag of success
-        Return True
+        ''Return the flag of success: the encoder's exit code 0
+        Return p.ExitCode = 0
     End Function
 
     Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix

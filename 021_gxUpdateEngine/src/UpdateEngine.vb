@@ -142,12 +142,14 @@ Public Class UpdateEngine
                 myfile = My.Application.Info.DirectoryPath & currentLine.Tag & currentLine.SubItems.Item(1).Text
                 success = UpdateFile(currentLine.SubItems.Item(4).Text, myfile)
 
-                ' Write local config
-                Dim WriteConfig As New cUpdateKernel
-                WriteConfig.WriteXMLFile(currentLine.Text, currentLine.SubItems.Item(5).Text, currentLine.SubItems.Item(3).Text)
+                ' Write local config; a failed download leaves the row red and the old version
+                If success Then
+                    Dim WriteConfig As New cUpdateKernel
+                    WriteConfig.WriteXMLFile(currentLine.Text, currentLine.SubItems.Item(5).Text, currentLine.SubItems.Item(3).Text)
 
-                currentLine.ForeColor = Color.Black
-                currentLine.SubItems.Item(2).Text = currentLine.SubItems.Item(3).Text
+                    currentLine.ForeColor = Color.Black
+                    currentLine.SubItems.Item(2).Text = currentLine.SubItems.Item(3).Text
+                End If
             End If
         Next
     End Sub
@@ -206,25 +208,32 @@ Public Class UpdateEngine
 
         Try
             Dim WebReq As WebRequest = WebRequest.Create(myLink)
-            Dim WebRes As WebResponse = WebReq.GetResponse()
-            Dim mgstr As Stream = WebRes.GetResponseStream()
-            Dim mred As New BinaryReader(mgstr)
-            Dim mwritten As New FileStream(myFile, FileMode.Create)
-            Dim hlenght As Long = WebRes.ContentLength
-            Dim lastbitr As Long
+            Using WebRes As WebResponse = WebReq.GetResponse()
+                Dim mgstr As Stream = WebRes.GetResponseStream()
+                Dim mred As New BinaryReader(mgstr)
+                ' Written beside the target first, so a failed download leaves the old file as it was.
+                Using mwritten As New FileStream(myFile & ".part", FileMode.Create)
+                    Dim hlenght As Long = WebRes.ContentLength
+                    Dim lastbitr As Long
 
-            For i As Long = 1 To WebRes.ContentLength
-                mwritten.WriteByte(mred.ReadByte())
-                lastbitr = Progress(i, hlenght, lastbitr)
-            Next
+                    For i As Long = 1 To WebRes.ContentLength
+                        mwritten.WriteByte(mred.ReadByte())
+                        lastbitr = Progress(i, hlenght, lastbitr)
+                    Next
+                    ' Without a content length (-1) the reply is copied to its end.
+                    If hlenght = -1 Then mgstr.CopyTo(mwritten)
 
-            mwritten.Flush()
-            mwritten.Close()
-            WebRes.Close()
+                    mwritten.Flush()
+                    mwritten.Close()
+                End Using
+                WebRes.Close()
+            End Using
+            My.Computer.FileSystem.MoveFile(myFile & ".part", myFile, True)
             dlBar.Value = 0
 
             Return True 'Download complete
         Catch ex As Exception
+            If File.Exists(myFile & ".part") Then File.Delete(myFile & ".part")
             Return False 'Download failed
         End Try
     End Function

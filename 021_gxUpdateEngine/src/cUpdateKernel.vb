@@ -85,21 +85,26 @@ Public Class cUpdateKernel
     Public Sub dwlByLink(ByVal myLink As String, ByVal myFile As String)
         Try
             Dim wRQuest As WebRequest = Net.WebRequest.Create(myLink)
-            Dim wResp As Net.WebResponse = wRQuest.GetResponse()
-            Dim sStream As IO.Stream = wResp.GetResponseStream()
-            Dim bReader As New IO.BinaryReader(sStream)
-            Dim fStream As New IO.FileStream(myFile, IO.FileMode.Create)
-            Dim iByte As Long
+            Using wResp As Net.WebResponse = wRQuest.GetResponse()
+                Dim sStream As IO.Stream = wResp.GetResponseStream()
+                Dim bReader As New IO.BinaryReader(sStream)
+                Using fStream As New IO.FileStream(myFile, IO.FileMode.Create)
+                    Dim iByte As Long
 
-            For iByte = 1 To wResp.ContentLength
-                fStream.WriteByte(bReader.ReadByte)
-            Next
+                    For iByte = 1 To wResp.ContentLength
+                        fStream.WriteByte(bReader.ReadByte)
+                    Next
+                    ' Without a content length (-1) the reply is copied to its end.
+                    If wResp.ContentLength = -1 Then sStream.CopyTo(fStream)
 
-            fStream.Flush()
-            fStream.Close()
-            wResp.Close()
+                    fStream.Flush()
+                    fStream.Close()
+                End Using
+                wResp.Close()
+            End Using
         Catch ex As Exception
-
+            ' The caller learns that the download failed.
+            Throw
         End Try
 
     End Sub

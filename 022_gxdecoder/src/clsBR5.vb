@@ -10,19 +10,21 @@ Public Class clsBR5
     Public strDestFile As String
 
     Public Function InvertByteByByte() As Boolean
-        Dim strFilei As FileStream = New FileStream(Me.strSourceFile, FileMode.Open)
-        ' Create overwrites any existing destination file.
-        Dim strFileo As FileStream = New FileStream(Me.strDestFile, FileMode.Create)
-        Dim StartPos As Long = 1
-        Dim readb As Byte
-        ' Runs exactly Length times, one byte each. An empty source gives an empty output.
-        For i As Long = StartPos To strFilei.Length
-            readb = strFilei.ReadByte
-            readb = 255 - readb
-            strFileo.WriteByte(readb)
-        Next
-        strFilei.Close()
-        strFileo.Close()
+        Using strFilei As FileStream = New FileStream(Me.strSourceFile, FileMode.Open)
+            ' Create overwrites any existing destination file.
+            Using strFileo As FileStream = New FileStream(Me.strDestFile, FileMode.Create)
+                Dim StartPos As Long = 1
+                Dim readb As Byte
+                ' Runs exactly Length times, one byte each. An empty source gives an empty output.
+                For i As Long = StartPos To strFilei.Length
+                    readb = strFilei.ReadByte
+                    readb = 255 - readb
+                    strFileo.WriteByte(readb)
+                Next
+                strFilei.Close()
+                strFileo.Close()
+            End Using
+        End Using
     End Function
 
 

@@ -47,29 +47,31 @@ Public Class clsDecoder
     Public Function DecoderAAC(ByVal strTempFile As String) As Boolean
         On Error GoTo 0
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\faad.exe "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\faad.exe"
 
         ' The argument passed in is overwritten, so output always goes to OutputFileName.
         strTempFile = OutputFileName
         ' Each path is wrapped in quotes so a path with spaces reaches the tool as one argument.
-        Dim strShell As String = strCMD & Chr(34) & InputFileName & Chr(34) & " -o " & Chr(34) & strTempFile & Chr(34)
+        Dim strShell As String = Chr(34) & InputFileName & Chr(34) & " -o " & Chr(34) & strTempFile & Chr(34)
         ' Waiting for the process means the WAV exists (if the tool succeeded) when this returns.
-        Shell(strShell, vbHide, True)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        ' Always True. The external tool's outcome is not checked.
-        Return True
+        ' True when the external tool exits with 0.
+        Return p.ExitCode = 0
 
     End Function
     Public Function DecoderLPAC(ByVal strTempFile As String) As Boolean
         On Error GoTo 0
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\lpac.exe -x "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\lpac.exe"
 
         strTempFile = OutputFileName
-        Dim strShell As String = strCMD & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
-        Shell(strShell, vbHide, True)
+        Dim strShell As String = "-x " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
 
     End Function
 
@@ -77,61 +79,66 @@ Public Class clsDecoder
     Public Function DecoderSHN(ByVal strTempFile As String) As Boolean
         On Error GoTo 0
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\Shortn32.exe -x "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\Shortn32.exe"
 
         strTempFile = OutputFileName
-        Dim strShell As String = strCMD & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
-        Shell(strShell, vbHide, True)
+        Dim strShell As String = "-x " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
 
     End Function
 
     Public Function DecoderOpus(ByVal strTempFile As String) As Boolean
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\opusdec.exe "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\opusdec.exe"
 
         strTempFile = OutputFileName
-        Dim strShell As String = strCMD & " " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
-        Shell(strShell, vbHide, True)
+        Dim strShell As String = Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
 
     End Function
 
 
     Public Function DecoderTAK(ByVal strTempFile As String) As Boolean
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\takc.exe "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\takc.exe"
 
         strTempFile = OutputFileName
-        Dim strShell As String = strCMD & "-d -wm0 " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
-        Shell(strShell, vbHide, True)
+        Dim strShell As String = "-d -wm0 " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
 
     End Function
     Public Function DecoderALS(ByVal strTempFile As String) As Boolean
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe"
 
         strTempFile = OutputFileName
-        Dim strShell As String = strCMD & "-x " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
-        Shell(strShell, vbHide, True)
+        Dim strShell As String = "-x " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
 
     End Function
 
     Public Function DecoderRKA(ByVal strTempFile As String) As Boolean
 
-        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\rkau.exe "
+        Dim strCMD As String = My.Application.Info.DirectoryPath & "\Encoder\rkau.exe"
 
         strTempFile = OutputFileName
-        Dim strShell As String = strCMD & " " & Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
-        Shell(strShell, vbHide, True)
+        Dim strShell As String = Chr(34) & InputFileName & Chr(34) & " " & Chr(34) & strTempFile & Chr(34)
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
 
-        Return True
+        Return p.ExitCode = 0
 
     End Function
     ''' <summary>
@@ -148,6 +155,7 @@ Public Class clsDecoder
         Dim intLength As Long
         Dim intProgress As Integer
         Dim strTempFile As String = ""
+        Dim decoded As Boolean = True
 
         filInput = My.Computer.FileSystem.GetFileInfo(Me.InputFileName)
         strExt = LCase(filInput.Extension)
@@ -183,7 +191,7 @@ Public Class clsDecoder
                 ' DecoderAAC reads InputFileName, so it is pointed at the restored temp file. The
                 ' object keeps this changed path afterwards.
                 Me.InputFileName = strTmpFile
-                DecoderAAC(strTempFile)
+                decoded = DecoderAAC(strTempFile)
                 GoTo ExitLoop
             Case ".br3"
                 Dim br5 As New clsBR5
@@ -214,28 +222,28 @@ Public Class clsDecoder
             Case ".spx"
                 decoder = BassSpx.BASS_SPX_StreamCreateFile(Me.InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
             Case ".la"
-                decoder = BassWinamp.BASS_WINAMP_StreamCreate(Me.InputFileName, BASSFlag.BASS_DEFAULT)
+                decoder = BassWinamp.BASS_WINAMP_StreamCreate(Me.InputFileName, BASSFlag.BASS_STREAM_DECODE)
             Case ".opus"
                 decoder = BassOpus.BASS_OPUS_StreamCreateFile(Me.InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
             Case ".cda"
                 decoder = BassCd.BASS_CD_StreamCreateFile(Me.InputFileName, BASSFlag.BASS_STREAM_DECODE)
             Case ".mp4", ".aac", ".m4a", ".mov"
-                DecoderAAC(strTempFile)
+                decoded = DecoderAAC(strTempFile)
                 GoTo ExitLoop
             Case ".pac"
-                DecoderLPAC(strTempFile)
+                decoded = DecoderLPAC(strTempFile)
                 GoTo ExitLoop
             Case ".shn"
-                DecoderSHN(strTempFile)
+                decoded = DecoderSHN(strTempFile)
                 GoTo ExitLoop
             Case ".als"
-                DecoderALS(strTempFile)
+                decoded = DecoderALS(strTempFile)
                 GoTo ExitLoop
             Case ".rka"
-                DecoderRKA(strTempFile)
+                decoded = DecoderRKA(strTempFile)
                 GoTo ExitLoop
             Case ".tak"
-                DecoderTAK(strTempFile)
+                decoded = DecoderTAK(strTempFile)
                 GoTo ExitLoop
 
 
@@ -256,6 +264,9 @@ Public Class clsDecoder
                     If InStr(strExtList, strExt, vbTextCompare) Then
                         decoder = BassWinamp.BASS_WINAMP_StreamCreate(Me.InputFileName, BASSFlag.BASS_STREAM_DECODE)
                     End If
+                    ' The first plugin that opens the file is kept; the others are unloaded again.
+                    If decoder <> 0 Then Exit For
+                    BassWinamp.BASS_WINAMP_UnloadPlugin(handle)
                 Next
             End If
         Catch ex As Exception
@@ -268,25 +279,33 @@ Public Class clsDecoder
 
 
         ' Writes 16-bit samples. The WAV format is taken from the decoder channel.
-        Dim wrWav As New WaveWriter(strTempFile, decoder, 16, True)
+        Dim wrWav As WaveWriter = Nothing
+        Try
+            wrWav = New WaveWriter(strTempFile, decoder, 16, True)
 
-        ' The length given to the library is in bytes. 32768 bytes fills 16384 of these shorts per
-        ' call, and r is the byte count actually read.
-        buffer = New Short(32768) {}
+            ' The length given to the library is in bytes. 32768 bytes fills 16384 of these shorts per
+            ' call, and r is the byte count actually read.
+            buffer = New Short(32768) {}
 
-        ' decode the stream until the end ...
-        While Bass.BASS_ChannelIsActive(decoder) <> BASSActive.BASS_ACTIVE_STOPPED
+            ' decode the stream until the end ...
+            While Bass.BASS_ChannelIsActive(decoder) <> BASSActive.BASS_ACTIVE_STOPPED
 
-            ' decode some samples ...
-            r = Bass.BASS_ChannelGetData(decoder, buffer, 32768)
+                ' decode some samples ...
+                r = Bass.BASS_ChannelGetData(decoder, buffer, 32768)
 
-            ' ... and write it to the wave writer
-            wrWav.Write(buffer, r)
-            ' Position and length are both in bytes. For example, 5,292,000 of 10,584,000 gives
-            ' 50.
-            intProgress = (Bass.BASS_ChannelGetPosition(decoder) / Bass.BASS_ChannelGetLength(decoder)) * 100
-            RaiseEvent Progress(intProgress)
-        End While
+                ' ... and write it to the wave writer
+                wrWav.Write(buffer, r)
+                ' Position and length are both in bytes. For example, 5,292,000 of 10,584,000 gives
+                ' 50.
+                intProgress = (Bass.BASS_ChannelGetPosition(decoder) / Bass.BASS_ChannelGetLength(decoder)) * 100
+                RaiseEvent Progress(intProgress)
+            End While
+        Catch ex As Exception
+            ' A WAV that cannot be written frees the library, so a later call can initialise it again.
+            Bass.BASS_Free()
+            If wrWav IsNot Nothing Then wrWav.Close()
+            Return False
+        End Try
 
 
         ' free the input after the output ...
@@ -307,19 +326,22 @@ ExitLoop:
         Bass.BASS_Free()
         ' strTempFile was set from OutputFileName, so the value is unchanged.
         OutputFileName = strTempFile
-        Return True
+        ' False when an external tool failed.
+        Return decoded
 
     End Function
 
 
     Public Function DecodeCLI(ByVal strTempFile As String) As Boolean
-        Dim strCMD As String = My.Application.Info.DirectoryPath + "\Encoder\gxSpeechEnc.exe "
+        Dim strCMD As String = My.Application.Info.DirectoryPath + "\Encoder\gxSpeechEnc.exe"
         strTempFile = Me.OutputFileName
-        ' Arguments are joined with commas in a single token, and the paths are not quoted.
-        Dim strShell As String = strCMD & "D,PCM," & Me.InputFileName & "," & strTempFile & ",0,0,0,0,0)"
+        ' Arguments are joined with commas in a single token, quoted so that paths with spaces stay
+        ' in it.
+        Dim strShell As String = Chr(34) & "D,PCM," & Me.InputFileName & "," & strTempFile & ",0,0,0,0,0)" & Chr(34)
 
-        Shell(strShell, vbHide, True)
-        Return True
+        Dim p As Process = Process.Start(New ProcessStartInfo(strCMD, strShell) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
+        Return p.ExitCode = 0
     End Function
     ''' <summary>
     ''' Comma-separated, lowercase, with a leading dot, matching the form Decode compares against.

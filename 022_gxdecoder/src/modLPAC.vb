@@ -71,10 +71,9 @@ Module modLPAC
 
 	
 	Function EncodeLPAC(ByVal strInputFile As String, ByVal strOutputFile As String, ByVal Version As Integer, ByVal CompMode As Integer, ByVal JointStereo As Integer, ByVal RA As Integer) As Integer
-		' Any runtime error is swallowed, and res_long then keeps its initial 0, so a 0 result
-		' alone does not prove success.
+		' Any runtime error is swallowed, and res_long then keeps its initial -1, a fatal failure.
 		On Error Resume Next
-		Dim res_long As Long
+		Dim res_long As Long = -1
 		
 		' Whatever version is requested, 6 is always sent to the codec.
 		If Version <> 6 Then
@@ -90,11 +89,10 @@ Module modLPAC
 	End Function
 
 	Function DecoderLPAC(ByVal strInputFile As String, ByVal strOutputFile As String) As Long
-		' As in EncodeLPAC, a failed call leaves res at 0, so check the output file as described
-		' above.
+		' As in EncodeLPAC, a failed call leaves res at -1, a fatal failure.
 		On Error Resume Next
 		
-		Dim res As Long
+		Dim res As Long = -1
 		
 		
 		res = DecodePacFile_dll(strInputFile, strOutputFile)

@@ -269,7 +269,7 @@ Public Class tagHelper
                         sFile.Tag.Year = CType(sTag.Year, UInteger)
                         sFile.Save()
                     Catch ex As Exception
-
+                        Return False
                     End Try
             End Select
             Return True
@@ -290,6 +290,7 @@ Public Class tagHelper
         ' This runs outside any Try, so a bad path or an unreadable image throws to the
         ' caller.
         Dim sFile As TagLib.File = TagLib.File.Create(strFile)
+        Dim piList As New List(Of TagLib.IPicture)
         For Each si As SongPic In _Images
             Dim msImage As New IO.MemoryStream()
             ' Every image is re-encoded as JPEG, whatever its source format. That is why the
@@ -301,11 +302,10 @@ Public Class tagHelper
 
             piFrontCover.MimeType = "image/jpeg"
             piFrontCover.Type = si.type
-            ' This is a one-element array. Assigning it to Pictures replaces the tag's whole
-            ' picture list instead of adding to it.
-            Dim piList(0) As TagLib.IPicture
-            piList(0) = piFrontCover
-            Dim pics As TagLib.IPicture() = piList
+            ' The list holds every picture so far. Assigning it to Pictures replaces the tag's
+            ' whole picture list, so the file ends with all the images.
+            piList.Add(piFrontCover)
+            Dim pics As TagLib.IPicture() = piList.ToArray()
             sFile.Tag.Pictures = pics
             sFile.Save()
         Next

@@ -60,6 +60,11 @@ Public Class WmaTranscoderPlugin
         ' The decode flag means the stream is only pulled through BASS_ChannelGetData and never
         ' sent to an output device.
         Dim handle As Integer = Bass.BASS_StreamCreateFile(sFile, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+        ' A source that cannot be opened returns before the encoder writes a file.
+        If handle = 0 Then
+            Bass.BASS_Free()
+            Return (False)
+        End If
 
         Dim vbrBitrate As Integer
         ' A setting text that matches no case leaves vbrBitrate at 0.
@@ -106,10 +111,13 @@ Public Class WmaTranscoderPlugin
 
         Bass.BASS_ChannelPlay(handle, False)
 
-        ' The loop runs until the decode stream reaches its end.
-        While Bass.BASS_ChannelIsActive(handle) <> 0
-            Bass.BASS_ChannelGetData(handle, data, 32768)
-            BassWma.BASS_WMA_EncodeWrite(handle_wma, data, 32768)
+        ' The loop runs until the decode stream reaches its end or a write fails. Only the bytes
+        ' read are encoded.
+        Dim r As Integer
+        Dim written As Boolean = True
+        While Bass.BASS_ChannelIsActive(handle) <> 0 And written
+            r = Bass.BASS_ChannelGetData(handle, data, 32768)
+            If r > 0 Then written = BassWma.BASS_WMA_EncodeWrite(handle_wma, data, r)
         End While
 
         Bass.BASS_StreamFree(handle)
@@ -117,7 +125,7 @@ Public Class WmaTranscoderPlugin
         Bass.BASS_Free()
         BassWma.BASS_WMA_EncodeClose(handle_wma)
 
-        Return (True)
+        Return (written)
 
     End Function
     Public Function GetSuffix() As String Implements AddIns.Interfaces.IPlugin.GetSuffix

@@ -57,17 +57,18 @@ Public Class WavPackPlugin
 
         ' The paths are wrapped in double quotes so that spaces in them survive. The options from
         ' CreateWVRules go before the two paths.
-        cmd1 = appPath & "\Encoder\wavpack.exe -q -i " & CreateWVRules() & " " & Chr(34) & sFile & Chr(34) & " " & Chr(34) & dFile & Chr(34)
-        ' Shell waits for the encoder to exit, and then every process named wavpack is killed, not
-        ' only the one started here.
-        Shell(cmd1, AppWinStyle.Hide, True)
-        Dim p As Process
-        Dim myProcesslist As Process() = Process.GetProcessesByName("wavpack")
+        cmd1 = "-q -i " & CreateWVRules() & " " & Chr(34) & sFile & Chr(34) & " " & Chr(34) & dFile & Chr(34)
+        ' This waits for the encoder to exit; then only the process started here is killed, should
+        ' it still run, so other conversions keep their encoders.
+        Dim p As Process = Process.Start(New ProcessStartInfo(appPath & "\Encoder\wavpack.exe", cmd1) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        p.WaitForExit()
+        Dim myProcesslist As Process() = {p}
         For Each p In myProcesslist
-            p.Kill()
+            If Not p.HasExited Then p.Kill()
         Next
 
-        Return True
+        ' An exit code other than 0 means the encoder failed.
+        Return p.ExitCode = 0
 
 err_processfile:
         Exit Function
