@@ -27,6 +27,20 @@ Public Class FlacTests
     End Sub
 
     <Fact>
+    Sub NonSubsetFilesCompressAsWellAsSubsetOnes()
+        Dim s As ApplicationSettingsBase = SettingsOf(GetType(Addns.gx_flac.FlacPlugin))
+        Dim src As String = MakeWav("flac-lax.wav")
+        s("FLACCompression") = 8
+        Dim subset As Long = New FileInfo(Encode(src, "flac-subset.flac")).Length
+        s("FLAC_NonSubSetFiles") = True
+        Try
+            Assert.True(New FileInfo(Encode(src, "flac-lax.flac")).Length <= subset)
+        Finally
+            s("FLAC_NonSubSetFiles") = False
+        End Try
+    End Sub
+
+    <Fact>
     Sub ConfigLoadsAndSavesItsSettings()
         Dim s As ApplicationSettingsBase = SettingsOf(GetType(Addns.gx_flac.config))
         s("FLAC_Verify") = False

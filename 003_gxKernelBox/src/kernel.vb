@@ -24,7 +24,7 @@ Public Class Kernel
         kernel_output.copyright = "(c) 2013 Example Software, John Doe, All rights reserved."
         kernel_output.decoder_lib_version_support = 341
         kernel_output.gxt_version_support_major = 8
-        kernel_output.gxt_version_support_major = 8
+        kernel_output.gxt_version_support_minor = 8
         kernel_output.gxt_version_support_revision = 0
         ' Local time in the current culture's format, so the text differs between machines.
         kernel_output._date = Now.ToString

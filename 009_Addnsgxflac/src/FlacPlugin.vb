@@ -103,7 +103,7 @@ Public Class FlacPlugin
         If My.Settings.FLAC_ReplayGain = True Then Rules = Rules & " --replay-gain "
 
         'Check For Non-Subset Files
-        If My.Settings.FLAC_NonSubSetFiles = True Then Rules = Rules & " -lax "
+        If My.Settings.FLAC_NonSubSetFiles = True Then Rules = Rules & " --lax "
 
         'Check For M-
         If My.Settings.FLAC_TryModSide = True Then Rules = Rules & " -m "

@@ -289,12 +289,13 @@ Public Class Class1
     Private Function GetPicture(ByVal url As String) As Drawing.Image
         Try
             'Declare webClient
-            Dim webClient As New System.Net.WebClient
-            'Download picture from Url as Bytes
-            Dim memStream As New System.IO.MemoryStream(webClient.DownloadData(url))
-            ' The stream is left open because an Image from FromStream needs its stream for as
-            ' long as the image is used.
-            Return Drawing.Image.FromStream(memStream) 'Return memStream as Image
+            Using webClient As New System.Net.WebClient
+                'Download picture from Url as Bytes
+                Dim memStream As New System.IO.MemoryStream(webClient.DownloadData(url))
+                ' The stream is left open because an Image from FromStream needs its stream for as
+                ' long as the image is used.
+                Return Drawing.Image.FromStream(memStream) 'Return memStream as Image
+            End Using
         Catch ex As Exception
             Return Nothing 'If error, return Nothing
         End Try
