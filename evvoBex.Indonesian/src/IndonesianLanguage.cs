@@ -1,5 +1,3 @@
-using System.Diagnostics;
-using System.Text;
 using AddIns.Interfaces;
 
 namespace Localization.Indonesian
@@ -11,11 +9,6 @@ namespace Localization.Indonesian
     public class IndonesianLanguage : ILanguage
     {
         private AddIns.Interfaces.ILanguage objHost;
-
-        [DebuggerNonUserCode()]
-        public IndonesianLanguage()
-        {
-        }
 
         string ILanguage.GetResource(string _name)
         {
