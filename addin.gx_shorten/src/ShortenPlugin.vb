@@ -47,15 +47,14 @@ Public Class ShortenPlugin
         Return "shn"
     End Function
     Public Sub ShowConfig() Implements AddIns.Interfaces.IPlugin.ShowConfig
-        ' 64 is MsgBoxStyle.Information.
-        MsgBox("No config possible.", 64, "Info")
+        MsgBox("No config possible.", MsgBoxStyle.Information, "Info")
     End Sub
     Public Sub About() Implements AddIns.Interfaces.IPlugin.About
         Dim sAbout As String
         sAbout = "PelraVex Transcoder Shorten Addin" + vbLf
         sAbout += "(C) 2007,2012 by Jane Doe" + vbLf
         sAbout += "All rights reserved" + vbLf
-        MsgBox(sAbout, 64, "About")
+        MsgBox(sAbout, MsgBoxStyle.Information, "About")
     End Sub
     Public Function GetFormatLong() As String Implements AddIns.Interfaces.IPlugin.GetFormatLong
         Return "Shorten Lossless Audio (SHN)"
