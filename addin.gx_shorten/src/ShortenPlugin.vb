@@ -32,13 +32,13 @@ Public Class ShortenPlugin
     End Property
     Public Function processFile() As Boolean Implements AddIns.Interfaces.IPlugin.processFile
         ' shorten.exe must sit in an Encoder folder under My.Application.Info.DirectoryPath.
-        Dim sTemp As String = ""
+        Dim sArguments As String = ""
         ' Each path is wrapped in quotes so that paths containing spaces reach the encoder as
         ' single arguments, source first, then destination.
-        sTemp += " """ + sFile + """ """ + dFile + """"
+        sArguments += " """ + sFile + """ """ + dFile + """"
         ' The encoder window is hidden, and WaitForExit blocks until the encoder exits, so the
         ' destination file is finished before this returns; an exit code other than 0 gives False.
-        Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath + "\Encoder\shorten.exe", sTemp) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath + "\Encoder\shorten.exe", sArguments) With {.WindowStyle = ProcessWindowStyle.Hidden})
         p.WaitForExit()
         Return p.ExitCode = 0
     End Function
