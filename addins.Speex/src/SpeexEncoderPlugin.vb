@@ -43,16 +43,16 @@ Public Class SpeexEncoderPlugin
     ''' The source and destination files must both be set before this is called.
     ''' </summary>
     Public Function processFile() As Boolean Implements AddIns.Interfaces.IPlugin.processFile
-      Dim strExec As String 
+      Dim strArguments As String 
       ' The encoder is found in an Encoder folder beside the application's executable, not via the
       ' current directory or PATH.
-      strExec = ""
+      strArguments = ""
       ' Each path is wrapped in double quotes so paths with spaces stay one argument each, e.g.
       ' C:\My Audio\a.wav becomes "C:\My Audio\a.wav".
-      strExec += " " + Chr(34) + sFile + Chr(34) + " " + Chr(34) + dFile + Chr(34)
+      strArguments += " " + Chr(34) + sFile + Chr(34) + " " + Chr(34) + dFile + Chr(34)
       ' Blocks until the encoder process exits, with its window hidden, so the destination file is
       ' finished when this returns; an exit code other than 0 gives False.
-      Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath + "\Encoder\speexenc.exe", strExec) With {.WindowStyle = ProcessWindowStyle.Hidden})
+      Dim p As Process = Process.Start(New ProcessStartInfo(My.Application.Info.DirectoryPath + "\Encoder\speexenc.exe", strArguments) With {.WindowStyle = ProcessWindowStyle.Hidden})
       p.WaitForExit()
       Return p.ExitCode = 0
     End Function
