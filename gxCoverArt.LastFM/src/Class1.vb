@@ -81,8 +81,7 @@ Public Class Class1
         Try
             Dim webClient As New System.Net.WebClient
             Dim data As New MemoryStream(webClient.DownloadData(url))
-            Dim img As System.Drawing.Image = Image.FromStream(data)
-            Return img
+            Return Image.FromStream(data)
         Catch ex As Exception
             Return Nothing
         End Try
