@@ -1,5 +1,5 @@
-' The Amazon service types that the generated files in this folder refer to and that the first commit
-' lacks. Nothing in the add-in calls them, so each is a plain declaration.
+' The Amazon service types that the generated files in this folder refer to but do not declare.
+' Nothing in the add-in calls them, so each is a plain declaration.
 Namespace AWSECommerceService
 
     Public Class Price
