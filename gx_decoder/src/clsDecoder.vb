@@ -154,7 +154,7 @@ Public Class clsDecoder
         Dim filInput As IO.FileInfo
         Dim intLength As Long
         Dim intProgress As Integer
-        Dim strTempFile As String = ""
+        Dim strOutFile As String = ""
         Dim decoded As Boolean = True
 
         filInput = My.Computer.FileSystem.GetFileInfo(Me.InputFileName)
@@ -169,7 +169,7 @@ Public Class clsDecoder
             Return False
         End If
 
-        strTempFile = Me.OutputFileName
+        strOutFile = Me.OutputFileName
         Select Case strExt
             Case ".br5"
                 Dim br5 As New clsBR5
@@ -191,7 +191,7 @@ Public Class clsDecoder
                 ' DecoderAAC reads InputFileName, so it is pointed at the restored temp file. The
                 ' object keeps this changed path afterwards.
                 Me.InputFileName = strTmpFile
-                decoded = DecoderAAC(strTempFile)
+                decoded = DecoderAAC(strOutFile)
                 GoTo ExitLoop
             Case ".br3"
                 Dim br5 As New clsBR5
@@ -228,22 +228,22 @@ Public Class clsDecoder
             Case ".cda"
                 decoder = BassCd.BASS_CD_StreamCreateFile(Me.InputFileName, BASSFlag.BASS_STREAM_DECODE)
             Case ".mp4", ".aac", ".m4a", ".mov"
-                decoded = DecoderAAC(strTempFile)
+                decoded = DecoderAAC(strOutFile)
                 GoTo ExitLoop
             Case ".pac"
-                decoded = DecoderLPAC(strTempFile)
+                decoded = DecoderLPAC(strOutFile)
                 GoTo ExitLoop
             Case ".shn"
-                decoded = DecoderSHN(strTempFile)
+                decoded = DecoderSHN(strOutFile)
                 GoTo ExitLoop
             Case ".als"
-                decoded = DecoderALS(strTempFile)
+                decoded = DecoderALS(strOutFile)
                 GoTo ExitLoop
             Case ".rka"
-                decoded = DecoderRKA(strTempFile)
+                decoded = DecoderRKA(strOutFile)
                 GoTo ExitLoop
             Case ".tak"
-                decoded = DecoderTAK(strTempFile)
+                decoded = DecoderTAK(strOutFile)
                 GoTo ExitLoop
 
 
@@ -281,7 +281,7 @@ Public Class clsDecoder
         ' Writes 16-bit samples. The WAV format is taken from the decoder channel.
         Dim wrWav As WaveWriter = Nothing
         Try
-            wrWav = New WaveWriter(strTempFile, decoder, 16, True)
+            wrWav = New WaveWriter(strOutFile, decoder, 16, True)
 
             ' The length given to the library is in bytes. 32768 bytes fills 16384 of these shorts per
             ' call, and r is the byte count actually read.
@@ -324,8 +324,8 @@ ExitLoop:
 
         ' free all other resources
         Bass.BASS_Free()
-        ' strTempFile was set from OutputFileName, so the value is unchanged.
-        OutputFileName = strTempFile
+        ' strOutFile was set from OutputFileName, so the value is unchanged.
+        OutputFileName = strOutFile
         ' False when an external tool failed.
         Return decoded
 
