@@ -257,7 +257,7 @@ Public Class clsDecoder
                 Dim plugs As String() = BassWinamp.BASS_WINAMP_FindPlugins(My.Application.Info.DirectoryPath & "\waPlugs", BASSWINAMPFindPlugin.BASS_WINAMP_FIND_INPUT)
                 For Each p As String In plugs
                     handle = BassWinamp.BASS_WINAMP_LoadPlugin(p)
-                    filInput = My.Computer.FileSystem.GetFileInfo(p.ToString)
+                    filInput = My.Computer.FileSystem.GetFileInfo(p)
                     Dim strExtList As String = LCase(BassWinamp.BASS_WINAMP_GetExtentionsFilter(handle))
                     ' This is a substring test on the plugin's filter text, not an exact extension
                     ' match.
