@@ -10,19 +10,19 @@ Public Class clsBR5
     Public strDestFile As String
 
     Public Function InvertByteByByte() As Boolean
-        Using strFilei As FileStream = New FileStream(Me.strSourceFile, FileMode.Open)
+        Using fsInput As FileStream = New FileStream(Me.strSourceFile, FileMode.Open)
             ' Create overwrites any existing destination file.
-            Using strFileo As FileStream = New FileStream(Me.strDestFile, FileMode.Create)
+            Using fsOutput As FileStream = New FileStream(Me.strDestFile, FileMode.Create)
                 Dim StartPos As Long = 1
                 Dim readb As Byte
                 ' Runs exactly Length times, one byte each. An empty source gives an empty output.
-                For i As Long = StartPos To strFilei.Length
-                    readb = strFilei.ReadByte
+                For i As Long = StartPos To fsInput.Length
+                    readb = fsInput.ReadByte
                     readb = 255 - readb
-                    strFileo.WriteByte(readb)
+                    fsOutput.WriteByte(readb)
                 Next
-                strFilei.Close()
-                strFileo.Close()
+                fsInput.Close()
+                fsOutput.Close()
             End Using
         End Using
     End Function
