@@ -94,7 +94,6 @@ processFileErr:
     Private Function CreateMP3Rule() As String
         Dim codeString As String
         Dim presetvalue As Long
-        Dim thisArray As String()
 
         codeString = ""
         ' Zuerst checken ob Presets benutzt werden
@@ -130,13 +129,11 @@ processFileErr:
 
             ' jetzt noch VBR, CBR und ABR
             If My.Settings.MP3_VBR = True Then
-                thisArray = {codeString, " -V ", CStr(My.Settings.MP3_VBRQuality), "  -B ", CStr(My.Settings.MP3_VBRBitrate)}
-                codeString = String.Concat(thisArray)
+                codeString = codeString & " -V " & My.Settings.MP3_VBRQuality & "  -B " & My.Settings.MP3_VBRBitrate
             End If
 
             If My.Settings.MP3_CBR = True Then
-                thisArray = {codeString, " -b ", CStr(My.Settings.MP3_CBRBitrate), " -q ", CStr(My.Settings.MP3_CBRQuality), " --cbr "}
-                codeString = String.Concat(thisArray)
+                codeString = codeString & " -b " & My.Settings.MP3_CBRBitrate & " -q " & My.Settings.MP3_CBRQuality & " --cbr "
             End If
 
             If My.Settings.MP3_ABR = True Then
