@@ -218,7 +218,7 @@ Public Class player
 
   End Sub
 
-  Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
+  Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
 
     Dim actIndex As Integer
 
@@ -240,7 +240,7 @@ Public Class player
 
   End Sub
 
-  Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+  Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
 
     Dim actIndex As Integer
 
@@ -265,7 +265,7 @@ Public Class player
 
   End Sub
 
-  Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
+  Private Sub btnPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
 
     If isPaused Then
       Bass.BASS_ChannelPlay(strm, False)
