@@ -167,9 +167,7 @@ Public Class player
   ''' </summary>
   Sub StopPlayer()
 
-    Dim myResult As Boolean
-
-    myResult = Bass.BASS_ChannelStop(strm)
+    Bass.BASS_ChannelStop(strm)
 
     ' Winamp plugin resources are released only when a plugin handle is held.
     If waHandle <> 0 Then
