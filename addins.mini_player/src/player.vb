@@ -167,9 +167,7 @@ Public Class player
   ''' </summary>
   Sub StopPlayer()
 
-    Dim myResult As Boolean
-
-    myResult = Bass.BASS_ChannelStop(strm)
+    Bass.BASS_ChannelStop(strm)
 
     ' Winamp plugin resources are released only when a plugin handle is held.
     If waHandle <> 0 Then
@@ -218,7 +216,7 @@ Public Class player
 
   End Sub
 
-  Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
+  Private Sub btnPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrev.Click
 
     Dim actIndex As Integer
 
@@ -240,7 +238,7 @@ Public Class player
 
   End Sub
 
-  Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
+  Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
 
     Dim actIndex As Integer
 
@@ -265,7 +263,7 @@ Public Class player
 
   End Sub
 
-  Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
+  Private Sub btnPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
 
     If isPaused Then
       Bass.BASS_ChannelPlay(strm, False)
