@@ -53,7 +53,7 @@ Public Class WaveGainPlugin : Implements IPrePlugin
 
         Dim strCommand As String = My.Application.Info.DirectoryPath _
             & "\Tools\wavegain.exe -l " _
-            & CreateOGGRule() _
+            & CreateWaveGainRule() _
             & " """ & sFile & """"
         ' Runs hidden and waits for wavegain to exit, so the WAV is already adjusted in place when
         ' this returns; the quotes keep paths with spaces as one argument.
@@ -87,7 +87,7 @@ E1:
         Return "WaveGain Plugin"
     End Function
 
-    Private Function CreateOGGRule() As String
+    Private Function CreateWaveGainRule() As String
         Dim options As String = " --apply "
 
 
