@@ -92,25 +92,25 @@ E1:
 
 
         Dim strFileIni As String = My.Application.Info.DirectoryPath & "\Tools\wavegain.ini"
-        Dim stringReader As New gx_iniReader.iniReader
+        Dim myiniReader As New gx_iniReader.iniReader
         Dim lDBLimiter As Long
         Dim lGainType As Long
         Dim lClipping As Long
         Dim lDither As Long
-        Dim eTemp As Double
+        Dim dblExtraGain As Double
 
         ' 6dblimiter, extragain, gaintype, dither, clipping 
 
-        lDBLimiter = stringReader.ReadINIPara("wavegain", "6dblimiter", strFileIni)
-        eTemp = stringReader.ReadINIPara("wavegain", "extragain", strFileIni) / 10
-        lGainType = stringReader.ReadINIPara("wavegain", "gaintype", strFileIni)
-        lDither = stringReader.ReadINIPara("wavegain", "dither", strFileIni)
-        lClipping = stringReader.ReadINIPara("wavegain", "clipping", strFileIni)
+        lDBLimiter = myiniReader.ReadINIPara("wavegain", "6dblimiter", strFileIni)
+        dblExtraGain = myiniReader.ReadINIPara("wavegain", "extragain", strFileIni) / 10
+        lGainType = myiniReader.ReadINIPara("wavegain", "gaintype", strFileIni)
+        lDither = myiniReader.ReadINIPara("wavegain", "dither", strFileIni)
+        lClipping = myiniReader.ReadINIPara("wavegain", "clipping", strFileIni)
 
         ' The dither value goes to the tool exactly as read from the INI file.
         options &= " -d " & lDither & " "
         ' The extra gain in dB, written with a decimal point whatever the culture.
-        options &= " -g " & eTemp.ToString(Globalization.CultureInfo.InvariantCulture) & " "
+        options &= " -g " & dblExtraGain.ToString(Globalization.CultureInfo.InvariantCulture) & " "
 
         ' Only the value 1 turns on -n or -t; any other value leaves them off.
         If lClipping = 1 Then
