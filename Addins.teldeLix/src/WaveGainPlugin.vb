@@ -154,7 +154,7 @@ E1:
         For i = 0 To samplesCount - 1
             ' With _peakValue 16368, a sample of 1000 becomes 1000 * 32737 / 16368 ≈ 2000.06, and
             ' CShort rounds it to 2000.
-            _sampleData(i) = CShort((CInt(_sampleData(i)) * 32737) / CInt(_peakValue))
+            _sampleData(i) = CShort((CInt(_sampleData(i)) * 32737) / _peakValue)
         Next
 
         Marshal.Copy(_sampleData, 0, buffer, samplesCount)
