@@ -53,7 +53,7 @@ Public Class WaveGainPlugin : Implements IPrePlugin
 
         Dim strCommand As String = My.Application.Info.DirectoryPath _
             & "\Tools\wavegain.exe -l " _
-            & CreateOGGRule() _
+            & CreateWaveGainRule() _
             & " """ & sFile & """"
         ' Runs hidden and waits for wavegain to exit, so the WAV is already adjusted in place when
         ' this returns; the quotes keep paths with spaces as one argument.
@@ -87,30 +87,30 @@ E1:
         Return "WaveGain Plugin"
     End Function
 
-    Private Function CreateOGGRule() As String
+    Private Function CreateWaveGainRule() As String
         Dim options As String = " --apply "
 
 
         Dim strFileIni As String = My.Application.Info.DirectoryPath & "\Tools\wavegain.ini"
-        Dim stringReader As New gx_iniReader.iniReader
+        Dim myiniReader As New gx_iniReader.iniReader
         Dim lDBLimiter As Long
         Dim lGainType As Long
         Dim lClipping As Long
         Dim lDither As Long
-        Dim eTemp As Double
+        Dim dblExtraGain As Double
 
         ' 6dblimiter, extragain, gaintype, dither, clipping 
 
-        lDBLimiter = stringReader.ReadINIPara("wavegain", "6dblimiter", strFileIni)
-        eTemp = stringReader.ReadINIPara("wavegain", "extragain", strFileIni) / 10
-        lGainType = stringReader.ReadINIPara("wavegain", "gaintype", strFileIni)
-        lDither = stringReader.ReadINIPara("wavegain", "dither", strFileIni)
-        lClipping = stringReader.ReadINIPara("wavegain", "clipping", strFileIni)
+        lDBLimiter = myiniReader.ReadINIPara("wavegain", "6dblimiter", strFileIni)
+        dblExtraGain = myiniReader.ReadINIPara("wavegain", "extragain", strFileIni) / 10
+        lGainType = myiniReader.ReadINIPara("wavegain", "gaintype", strFileIni)
+        lDither = myiniReader.ReadINIPara("wavegain", "dither", strFileIni)
+        lClipping = myiniReader.ReadINIPara("wavegain", "clipping", strFileIni)
 
         ' The dither value goes to the tool exactly as read from the INI file.
         options &= " -d " & lDither & " "
         ' The extra gain in dB, written with a decimal point whatever the culture.
-        options &= " -g " & eTemp.ToString(Globalization.CultureInfo.InvariantCulture) & " "
+        options &= " -g " & dblExtraGain.ToString(Globalization.CultureInfo.InvariantCulture) & " "
 
         ' Only the value 1 turns on -n or -t; any other value leaves them off.
         If lClipping = 1 Then
@@ -154,7 +154,7 @@ E1:
         For i = 0 To samplesCount - 1
             ' With _peakValue 16368, a sample of 1000 becomes 1000 * 32737 / 16368 ≈ 2000.06, and
             ' CShort rounds it to 2000.
-            _sampleData(i) = CShort((CInt(_sampleData(i)) * 32737) / CInt(_peakValue))
+            _sampleData(i) = CShort((CInt(_sampleData(i)) * 32737) / _peakValue)
         Next
 
         Marshal.Copy(_sampleData, 0, buffer, samplesCount)
