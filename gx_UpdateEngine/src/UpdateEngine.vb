@@ -7,7 +7,7 @@ Public Class UpdateEngine
     Private Sub UpdateEngine_Load(sender As Object, e As EventArgs) Handles Me.Load
         'Versionsvergleich aufrufen
         'ListBox befüllen
-        Dim myastr As String
+        Dim CodecName As String
         Dim myUpdate As New cUpdateKernel
 
         'Temporäre Serverversion löschen, falls vorhanden.
@@ -21,15 +21,12 @@ Public Class UpdateEngine
             Me.Close()
         Else
             ' Zeilen für einzelne Dateien muss erstellt werden
-            Dim datei_arr() As String = {"MPC", "OFR", "MP3", "AAC", "FLAC", "OGG", "WavPack", "Opus", "AC3", "LPAC", "Shorten", "TrueAudio", "TAK", "ALS", "MP2", "APE"}
+            Dim CodecNames() As String = {"MPC", "OFR", "MP3", "AAC", "FLAC", "OGG", "WavPack", "Opus", "AC3", "LPAC", "Shorten", "TrueAudio", "TAK", "ALS", "MP2", "APE"}
 
-            For Each myastr In datei_arr
-                Dim CodecName As String
+            For Each CodecName In CodecNames
                 Dim Codec As cUpdateKernel.ueFileInfo
 
-                CodecName = myastr
-                Codec = New cUpdateKernel.ueFileInfo
-                Codec = myUpdate.getInfo(myastr)
+                Codec = myUpdate.getInfo(CodecName)
                 Dim ListViewContent As ListViewItem
 
                 ' DLL-Zeile anlegen
