@@ -154,10 +154,7 @@ Public Class UpdateEngine
     Public Function UpdateFile(mSource As String, mDest As String) As Boolean
         'Einzeldatei mit Hilfe eines Downloadlinks über Http aktualisieren
         Try
-            Dim dlerg As Boolean
-            dlerg = dwlByLink(mSource, mDest)
-
-            If Not dlerg Then
+            If Not dwlByLink(mSource, mDest) Then
                 Return False
             End If
 
