@@ -104,7 +104,7 @@ Public Class UpdateEngine
             ' Dateien analysieren und auf Updates prüfen
             AnalyzeVersions()
 
-            Dim currentLine As New ListViewItem
+            Dim currentLine As ListViewItem
             Dim i As Int64 = 0
 
             For Each currentLine In lvVersion.Items
@@ -130,7 +130,7 @@ Public Class UpdateEngine
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         'Updates durchführen
-        Dim currentLine As New ListViewItem
+        Dim currentLine As ListViewItem
         Dim myfile As String
         Dim success As Boolean
 
@@ -166,7 +166,7 @@ Public Class UpdateEngine
 
     Private Sub AnalyzeVersions()
         'Überprüft, ob eine aktuellere Version vorliegt
-        Dim currentLine As New ListViewItem
+        Dim currentLine As ListViewItem
         Dim ServerV(), LocalV() As String
 
 
