@@ -203,22 +203,22 @@ Public Class UpdateEngine
         Try
             Dim WebReq As WebRequest = WebRequest.Create(myLink)
             Using WebRes As WebResponse = WebReq.GetResponse()
-                Dim mgstr As Stream = WebRes.GetResponseStream()
-                Dim mred As New BinaryReader(mgstr)
+                Dim resStream As Stream = WebRes.GetResponseStream()
+                Dim resReader As New BinaryReader(resStream)
                 ' Written beside the target first, so a failed download leaves the old file as it was.
-                Using mwritten As New FileStream(myFile & ".part", FileMode.Create)
-                    Dim hlenght As Long = WebRes.ContentLength
-                    Dim lastbitr As Long
+                Using partFile As New FileStream(myFile & ".part", FileMode.Create)
+                    Dim length As Long = WebRes.ContentLength
+                    Dim lastPercent As Long
 
                     For i As Long = 1 To WebRes.ContentLength
-                        mwritten.WriteByte(mred.ReadByte())
-                        lastbitr = Progress(i, hlenght, lastbitr)
+                        partFile.WriteByte(resReader.ReadByte())
+                        lastPercent = Progress(i, length, lastPercent)
                     Next
                     ' Without a content length (-1) the reply is copied to its end.
-                    If hlenght = -1 Then mgstr.CopyTo(mwritten)
+                    If length = -1 Then resStream.CopyTo(partFile)
 
-                    mwritten.Flush()
-                    mwritten.Close()
+                    partFile.Flush()
+                    partFile.Close()
                 End Using
                 WebRes.Close()
             End Using
