@@ -231,18 +231,18 @@ Public Class UpdateEngine
             Return False 'Download failed
         End Try
     End Function
-    Public Function Progress(mValue1 As Long, mValue2 As Long, oldValue As Long) As Long
-        Dim x As Long = CLng(mValue1 / mValue2 * 100)
+    Public Function Progress(mBytes As Long, mLength As Long, oldValue As Long) As Long
+        Dim percent As Long = CLng(mBytes / mLength * 100)
 
         For i As Integer = 1 To 100 Step 5
-            If x > oldValue Then
-                dlBar.Value = CInt(x)
+            If percent > oldValue Then
+                dlBar.Value = CInt(percent)
 
-                lblBytes.Text = mValue1 & " / " & mValue2
+                lblBytes.Text = mBytes & " / " & mLength
                 lblBytes.Update()
             End If
         Next
 
-        Return x
+        Return percent
     End Function
 End Class
