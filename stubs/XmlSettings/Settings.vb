@@ -1,5 +1,5 @@
 ' Stand-in for the XmlSettings library's Settings class: sections of keys kept in one XML file,
-' <settings><section name="..."><key name="..." value="..." /></section></settings>. Only the members 021 calls.
+' <settings><section name="..."><key name="..." value="..." /></section></settings>. Only the members gx_UpdateEngine calls.
 Public Class Settings
 
     Private ReadOnly mFile As String
