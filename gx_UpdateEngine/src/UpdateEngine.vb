@@ -7,7 +7,7 @@ Public Class UpdateEngine
     Private Sub UpdateEngine_Load(sender As Object, e As EventArgs) Handles Me.Load
         'Versionsvergleich aufrufen
         'ListBox befüllen
-        Dim myastr As String
+        Dim CodecName As String
         Dim myUpdate As New cUpdateKernel
 
         'Temporäre Serverversion löschen, falls vorhanden.
@@ -21,15 +21,12 @@ Public Class UpdateEngine
             Me.Close()
         Else
             ' Zeilen für einzelne Dateien muss erstellt werden
-            Dim datei_arr() As String = {"MPC", "OFR", "MP3", "AAC", "FLAC", "OGG", "WavPack", "Opus", "AC3", "LPAC", "Shorten", "TrueAudio", "TAK", "ALS", "MP2", "APE"}
+            Dim CodecNames() As String = {"MPC", "OFR", "MP3", "AAC", "FLAC", "OGG", "WavPack", "Opus", "AC3", "LPAC", "Shorten", "TrueAudio", "TAK", "ALS", "MP2", "APE"}
 
-            For Each myastr In datei_arr
-                Dim CodecName As String
+            For Each CodecName In CodecNames
                 Dim Codec As cUpdateKernel.ueFileInfo
 
-                CodecName = myastr
-                Codec = New cUpdateKernel.ueFileInfo
-                Codec = myUpdate.getInfo(myastr)
+                Codec = myUpdate.getInfo(CodecName)
                 Dim ListViewContent As ListViewItem
 
                 ' DLL-Zeile anlegen
@@ -107,7 +104,7 @@ Public Class UpdateEngine
             ' Dateien analysieren und auf Updates prüfen
             AnalyzeVersions()
 
-            Dim currentLine As New ListViewItem
+            Dim currentLine As ListViewItem
             Dim i As Int64 = 0
 
             For Each currentLine In lvVersion.Items
@@ -133,7 +130,7 @@ Public Class UpdateEngine
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
         'Updates durchführen
-        Dim currentLine As New ListViewItem
+        Dim currentLine As ListViewItem
         Dim myfile As String
         Dim success As Boolean
 
@@ -157,10 +154,7 @@ Public Class UpdateEngine
     Public Function UpdateFile(mSource As String, mDest As String) As Boolean
         'Einzeldatei mit Hilfe eines Downloadlinks über Http aktualisieren
         Try
-            Dim dlerg As Boolean
-            dlerg = dwlByLink(mSource, mDest)
-
-            If Not dlerg Then
+            If Not dwlByLink(mSource, mDest) Then
                 Return False
             End If
 
@@ -172,7 +166,7 @@ Public Class UpdateEngine
 
     Private Sub AnalyzeVersions()
         'Überprüft, ob eine aktuellere Version vorliegt
-        Dim currentLine As New ListViewItem
+        Dim currentLine As ListViewItem
         Dim ServerV(), LocalV() As String
 
 
@@ -199,7 +193,7 @@ Public Class UpdateEngine
         Next
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
@@ -209,22 +203,22 @@ Public Class UpdateEngine
         Try
             Dim WebReq As WebRequest = WebRequest.Create(myLink)
             Using WebRes As WebResponse = WebReq.GetResponse()
-                Dim mgstr As Stream = WebRes.GetResponseStream()
-                Dim mred As New BinaryReader(mgstr)
+                Dim resStream As Stream = WebRes.GetResponseStream()
+                Dim resReader As New BinaryReader(resStream)
                 ' Written beside the target first, so a failed download leaves the old file as it was.
-                Using mwritten As New FileStream(myFile & ".part", FileMode.Create)
-                    Dim hlenght As Long = WebRes.ContentLength
-                    Dim lastbitr As Long
+                Using partFile As New FileStream(myFile & ".part", FileMode.Create)
+                    Dim length As Long = WebRes.ContentLength
+                    Dim lastPercent As Long
 
                     For i As Long = 1 To WebRes.ContentLength
-                        mwritten.WriteByte(mred.ReadByte())
-                        lastbitr = Progress(i, hlenght, lastbitr)
+                        partFile.WriteByte(resReader.ReadByte())
+                        lastPercent = Progress(i, length, lastPercent)
                     Next
                     ' Without a content length (-1) the reply is copied to its end.
-                    If hlenght = -1 Then mgstr.CopyTo(mwritten)
+                    If length = -1 Then resStream.CopyTo(partFile)
 
-                    mwritten.Flush()
-                    mwritten.Close()
+                    partFile.Flush()
+                    partFile.Close()
                 End Using
                 WebRes.Close()
             End Using
@@ -237,18 +231,18 @@ Public Class UpdateEngine
             Return False 'Download failed
         End Try
     End Function
-    Public Function Progress(mValue1 As Long, mValue2 As Long, oldValue As Long) As Long
-        Dim x As Long = CLng(mValue1 / mValue2 * 100)
+    Public Function Progress(mBytes As Long, mLength As Long, oldValue As Long) As Long
+        Dim percent As Long = CLng(mBytes / mLength * 100)
 
         For i As Integer = 1 To 100 Step 5
-            If x > oldValue Then
-                dlBar.Value = CInt(x)
+            If percent > oldValue Then
+                dlBar.Value = CInt(percent)
 
-                lblBytes.Text = mValue1 & " / " & mValue2
+                lblBytes.Text = mBytes & " / " & mLength
                 lblBytes.Update()
             End If
         Next
 
-        Return x
+        Return percent
     End Function
 End Class
