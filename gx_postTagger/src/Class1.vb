@@ -174,21 +174,18 @@ Public Class Class1
     End Function
 
 
-    Private Function LyricSearch(_artist1 As String, _title1 As String)
+    Private Function LyricSearch(artist As String, title As String)
 
         Dim myLyric As com.wikia.lyrics.LyricWiki
         myLyric = New com.wikia.lyrics.LyricWiki
-        Dim _artist, _title As String
-        _artist = _artist1
-        _title = _title1
 
 
-        If myLyric.checkSongExists(_artist1, _title1) = True Then
+        If myLyric.checkSongExists(artist, title) = True Then
 
 
             'ok found
             Dim _oc As com.wikia.lyrics.LyricsResult
-            _oc = myLyric.getSong(_artist1, _title1)
+            _oc = myLyric.getSong(artist, title)
             ' The text is turned back into ISO-8859-1 bytes and decoded as UTF-8. This recovers
             ' UTF-8 text that was read as Latin-1: "Ã©" becomes the bytes C3 A9, which decode to
             ' "é". Characters outside Latin-1 become "?" first.
