@@ -184,14 +184,14 @@ Public Class Class1
 
 
             'ok found
-            Dim _oc As com.wikia.lyrics.LyricsResult
-            _oc = myLyric.getSong(artist, title)
+            Dim songLyrics As com.wikia.lyrics.LyricsResult
+            songLyrics = myLyric.getSong(artist, title)
             ' The text is turned back into ISO-8859-1 bytes and decoded as UTF-8. This recovers
             ' UTF-8 text that was read as Latin-1: "Ã©" becomes the bytes C3 A9, which decode to
             ' "é". Characters outside Latin-1 become "?" first.
             Dim iso As Encoding = Encoding.GetEncoding("ISO-8859-1")
             Dim utf8 As Encoding = Encoding.UTF8
-            Dim s As String = _oc.lyrics
+            Dim s As String = songLyrics.lyrics
             Dim utfBytes As Byte() = iso.GetBytes(s)
             Return utf8.GetString(utfBytes)
 
