@@ -238,7 +238,7 @@ Public Class Class1
 
         Dim picUrl As String = ""
 
-        Dim someString As String = String.Empty
+        Dim imageUrl As String = String.Empty
         Try
 
             Dim strq As String
@@ -261,9 +261,9 @@ Public Class Class1
                         "image" = objXmlReader.LocalName) Then
                         ' Only the third image element in document order is taken; the first two
                         ' are counted and skipped. If the response has fewer than three,
-                        ' someString stays empty and an empty URL is returned.
+                        ' imageUrl stays empty and an empty URL is returned.
                         If x = 2 Then
-                            someString = objXmlReader.ReadElementString("image")
+                            imageUrl = objXmlReader.ReadElementString("image")
                             Exit While
                         Else
                             x = x + 1
@@ -272,8 +272,8 @@ Public Class Class1
                 End While
             End Using
 
-            If Not String.IsNullOrEmpty(someString) Then
-                picUrl = someString
+            If Not String.IsNullOrEmpty(imageUrl) Then
+                picUrl = imageUrl
 
             End If
         Catch ex As Exception
