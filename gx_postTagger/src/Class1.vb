@@ -313,7 +313,7 @@ Public Class Class1
             'Get path of new image I downloaded
             Dim Cover As New TagLib.Picture(imgPath)
             'Give the attachPicture frame the converted Coverart Image
-            Dim Frame As New TagLib.Id3v2.AttachedPictureFrame(CType(Cover, TagLib.IPicture))
+            Dim Frame As New TagLib.Id3v2.AttachedPictureFrame(Cover)
             'Put a description into the image (optional)
             Frame.MimeType = "image/jpeg"
             Frame.Description = "Front Cover"
