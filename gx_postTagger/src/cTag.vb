@@ -17,31 +17,31 @@ Public Class cTag
         Dim Extension As String = LCase(nfoFile.Extension)
 
         Try
-            Dim nnn As TagLib.File = TagLib.File.Create(strFileName)
+            Dim tagFile As TagLib.File = TagLib.File.Create(strFileName)
             ' Every missing text field becomes "" rather than Nothing, so sTag can be written back
             ' without null checks.
-            Dim Tag_Album As String = nnn.Tag.Album
+            Dim Tag_Album As String = tagFile.Tag.Album
             If Not String.IsNullOrEmpty(Tag_Album) Then
                 sTag.Album = Tag_Album
             Else
                 sTag.Album = ""
             End If
 
-            Dim tag_Performers As String = nnn.Tag.FirstPerformer
+            Dim tag_Performers As String = tagFile.Tag.FirstPerformer
             If Not String.IsNullOrEmpty(tag_Performers) Then
                 sTag.Artist = tag_Performers
             Else
                 sTag.Artist = ""
             End If
 
-            Dim txt_Comment As String = nnn.Tag.Comment
+            Dim txt_Comment As String = tagFile.Tag.Comment
             If Not String.IsNullOrEmpty(txt_Comment) Then
                 sTag.Comment = txt_Comment
             Else
                 sTag.Comment = ""
             End If
 
-            Dim txt_Title As String = nnn.Tag.Title
+            Dim txt_Title As String = tagFile.Tag.Title
             If Not String.IsNullOrEmpty(txt_Title) Then
                 sTag.Title = txt_Title
             Else
@@ -50,21 +50,21 @@ Public Class cTag
 
             ' Track and Year are numbers in TagLib and are turned into text here. A missing track
             ' arrives as 0 and is stored as "0", not "", so saveTag can still convert it.
-            Dim tag_Track As String = nnn.Tag.Track
+            Dim tag_Track As String = tagFile.Tag.Track
             If Not String.IsNullOrEmpty(tag_Track) Then
                 sTag.Track = tag_Track
             Else
                 sTag.Track = ""
             End If
 
-            Dim tag_Year As String = nnn.Tag.Year
+            Dim tag_Year As String = tagFile.Tag.Year
             If Not String.IsNullOrEmpty(tag_Year) Then
                 sTag.Year = tag_Year
             Else
                 sTag.Year = ""
             End If
 
-            Dim tag_Genre As String = nnn.Tag.FirstGenre
+            Dim tag_Genre As String = tagFile.Tag.FirstGenre
             If Not String.IsNullOrEmpty(tag_Genre) Then
                 sTag.Genre = tag_Genre
             Else
