@@ -152,35 +152,35 @@ Public Class cTag
                             APETag.Tag.Year = CUInt(sTag.Year)
                             APETag.Save()
                         Case ".flac"
-                            Dim APETag As TagLib.Flac.File = TagLib.File.Create(strFileName)
-                            APETag.Tag.Album = sTag.Album
-                            APETag.Tag.Performers = New String() {sTag.Artist}
-                            APETag.Tag.Comment = sTag.Comment
-                            APETag.Tag.Genres = New String() {sTag.Genre}
-                            APETag.Tag.Track = CUInt(sTag.Track)
-                            APETag.Tag.Title = sTag.Title
-                            APETag.Tag.Year = CUInt(sTag.Year)
-                            APETag.Save()
+                            Dim FLACTag As TagLib.Flac.File = TagLib.File.Create(strFileName)
+                            FLACTag.Tag.Album = sTag.Album
+                            FLACTag.Tag.Performers = New String() {sTag.Artist}
+                            FLACTag.Tag.Comment = sTag.Comment
+                            FLACTag.Tag.Genres = New String() {sTag.Genre}
+                            FLACTag.Tag.Track = CUInt(sTag.Track)
+                            FLACTag.Tag.Title = sTag.Title
+                            FLACTag.Tag.Year = CUInt(sTag.Year)
+                            FLACTag.Save()
                         Case ".wv"
-                            Dim APETag As TagLib.WavPack.File = TagLib.File.Create(strFileName)
-                            APETag.Tag.Album = sTag.Album
-                            APETag.Tag.Performers = New String() {sTag.Artist}
-                            APETag.Tag.Comment = sTag.Comment
-                            APETag.Tag.Genres = New String() {sTag.Genre}
-                            APETag.Tag.Track = CUInt(sTag.Track)
-                            APETag.Tag.Title = sTag.Title
-                            APETag.Tag.Year = CUInt(sTag.Year)
-                            APETag.Save()
+                            Dim WVTag As TagLib.WavPack.File = TagLib.File.Create(strFileName)
+                            WVTag.Tag.Album = sTag.Album
+                            WVTag.Tag.Performers = New String() {sTag.Artist}
+                            WVTag.Tag.Comment = sTag.Comment
+                            WVTag.Tag.Genres = New String() {sTag.Genre}
+                            WVTag.Tag.Track = CUInt(sTag.Track)
+                            WVTag.Tag.Title = sTag.Title
+                            WVTag.Tag.Year = CUInt(sTag.Year)
+                            WVTag.Save()
                         Case ".mpc"
-                            Dim APETag As TagLib.MusePack.File = TagLib.File.Create(strFileName)
-                            APETag.Tag.Album = sTag.Album
-                            APETag.Tag.Performers = New String() {sTag.Artist}
-                            APETag.Tag.Comment = sTag.Comment
-                            APETag.Tag.Genres = New String() {sTag.Genre}
-                            APETag.Tag.Track = CUInt(sTag.Track)
-                            APETag.Tag.Title = sTag.Title
-                            APETag.Tag.Year = CUInt(sTag.Year)
-                            APETag.Save()
+                            Dim MPCTag As TagLib.MusePack.File = TagLib.File.Create(strFileName)
+                            MPCTag.Tag.Album = sTag.Album
+                            MPCTag.Tag.Performers = New String() {sTag.Artist}
+                            MPCTag.Tag.Comment = sTag.Comment
+                            MPCTag.Tag.Genres = New String() {sTag.Genre}
+                            MPCTag.Tag.Track = CUInt(sTag.Track)
+                            MPCTag.Tag.Title = sTag.Title
+                            MPCTag.Tag.Year = CUInt(sTag.Year)
+                            MPCTag.Save()
                         Case ".mp4", ".m4a", ".m4b"
                             Dim MP4Tag As TagLib.Mpeg4.File = TagLib.File.Create(strFileName)
                             MP4Tag.Tag.Album = sTag.Album
@@ -193,15 +193,15 @@ Public Class cTag
                             MP4Tag.Save()
                         Case ".aac"
                             ' Only this branch passes an explicit ReadStyle to TagLib.
-                            Dim MP4Tag As TagLib.Aac.File = TagLib.File.Create(strFileName, TagLib.ReadStyle.Average)
-                            MP4Tag.Tag.Album = sTag.Album
-                            MP4Tag.Tag.Performers = New String() {sTag.Artist}
-                            MP4Tag.Tag.Comment = sTag.Comment
-                            MP4Tag.Tag.Genres = New String() {sTag.Genre}
-                            MP4Tag.Tag.Track = CUInt(sTag.Track)
-                            MP4Tag.Tag.Title = sTag.Title
-                            MP4Tag.Tag.Year = CUInt(sTag.Year)
-                            MP4Tag.Save()
+                            Dim AACTag As TagLib.Aac.File = TagLib.File.Create(strFileName, TagLib.ReadStyle.Average)
+                            AACTag.Tag.Album = sTag.Album
+                            AACTag.Tag.Performers = New String() {sTag.Artist}
+                            AACTag.Tag.Comment = sTag.Comment
+                            AACTag.Tag.Genres = New String() {sTag.Genre}
+                            AACTag.Tag.Track = CUInt(sTag.Track)
+                            AACTag.Tag.Title = sTag.Title
+                            AACTag.Tag.Year = CUInt(sTag.Year)
+                            AACTag.Save()
                         Case ".wma"
                             Dim ASFTag As TagLib.Asf.File = TagLib.File.Create(strFileName)
                             ASFTag.Tag.Album = sTag.Album
