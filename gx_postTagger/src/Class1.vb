@@ -174,27 +174,24 @@ Public Class Class1
     End Function
 
 
-    Private Function LyricSearch(_artist1 As String, _title1 As String)
+    Private Function LyricSearch(artist As String, title As String)
 
         Dim myLyric As com.wikia.lyrics.LyricWiki
         myLyric = New com.wikia.lyrics.LyricWiki
-        Dim _artist, _title As String
-        _artist = _artist1
-        _title = _title1
 
 
-        If myLyric.checkSongExists(_artist1, _title1) = True Then
+        If myLyric.checkSongExists(artist, title) = True Then
 
 
             'ok found
-            Dim _oc As com.wikia.lyrics.LyricsResult
-            _oc = myLyric.getSong(_artist1, _title1)
+            Dim songLyrics As com.wikia.lyrics.LyricsResult
+            songLyrics = myLyric.getSong(artist, title)
             ' The text is turned back into ISO-8859-1 bytes and decoded as UTF-8. This recovers
             ' UTF-8 text that was read as Latin-1: "Ã©" becomes the bytes C3 A9, which decode to
             ' "é". Characters outside Latin-1 become "?" first.
             Dim iso As Encoding = Encoding.GetEncoding("ISO-8859-1")
             Dim utf8 As Encoding = Encoding.UTF8
-            Dim s As String = _oc.lyrics
+            Dim s As String = songLyrics.lyrics
             Dim utfBytes As Byte() = iso.GetBytes(s)
             Return utf8.GetString(utfBytes)
 
@@ -241,7 +238,7 @@ Public Class Class1
 
         Dim picUrl As String = ""
 
-        Dim someString As String = String.Empty
+        Dim imageUrl As String = String.Empty
         Try
 
             Dim strq As String
@@ -264,9 +261,9 @@ Public Class Class1
                         "image" = objXmlReader.LocalName) Then
                         ' Only the third image element in document order is taken; the first two
                         ' are counted and skipped. If the response has fewer than three,
-                        ' someString stays empty and an empty URL is returned.
+                        ' imageUrl stays empty and an empty URL is returned.
                         If x = 2 Then
-                            someString = objXmlReader.ReadElementString("image")
+                            imageUrl = objXmlReader.ReadElementString("image")
                             Exit While
                         Else
                             x = x + 1
@@ -275,8 +272,8 @@ Public Class Class1
                 End While
             End Using
 
-            If Not String.IsNullOrEmpty(someString) Then
-                picUrl = someString
+            If Not String.IsNullOrEmpty(imageUrl) Then
+                picUrl = imageUrl
 
             End If
         Catch ex As Exception
@@ -316,7 +313,7 @@ Public Class Class1
             'Get path of new image I downloaded
             Dim Cover As New TagLib.Picture(imgPath)
             'Give the attachPicture frame the converted Coverart Image
-            Dim Frame As New TagLib.Id3v2.AttachedPictureFrame(CType(Cover, TagLib.IPicture))
+            Dim Frame As New TagLib.Id3v2.AttachedPictureFrame(Cover)
             'Put a description into the image (optional)
             Frame.MimeType = "image/jpeg"
             Frame.Description = "Front Cover"

@@ -17,31 +17,31 @@ Public Class cTag
         Dim Extension As String = LCase(nfoFile.Extension)
 
         Try
-            Dim nnn As TagLib.File = TagLib.File.Create(strFileName)
+            Dim tagFile As TagLib.File = TagLib.File.Create(strFileName)
             ' Every missing text field becomes "" rather than Nothing, so sTag can be written back
             ' without null checks.
-            Dim Tag_Album As String = nnn.Tag.Album
+            Dim Tag_Album As String = tagFile.Tag.Album
             If Not String.IsNullOrEmpty(Tag_Album) Then
                 sTag.Album = Tag_Album
             Else
                 sTag.Album = ""
             End If
 
-            Dim tag_Performers As String = nnn.Tag.FirstPerformer
+            Dim tag_Performers As String = tagFile.Tag.FirstPerformer
             If Not String.IsNullOrEmpty(tag_Performers) Then
                 sTag.Artist = tag_Performers
             Else
                 sTag.Artist = ""
             End If
 
-            Dim txt_Comment As String = nnn.Tag.Comment
+            Dim txt_Comment As String = tagFile.Tag.Comment
             If Not String.IsNullOrEmpty(txt_Comment) Then
                 sTag.Comment = txt_Comment
             Else
                 sTag.Comment = ""
             End If
 
-            Dim txt_Title As String = nnn.Tag.Title
+            Dim txt_Title As String = tagFile.Tag.Title
             If Not String.IsNullOrEmpty(txt_Title) Then
                 sTag.Title = txt_Title
             Else
@@ -50,21 +50,21 @@ Public Class cTag
 
             ' Track and Year are numbers in TagLib and are turned into text here. A missing track
             ' arrives as 0 and is stored as "0", not "", so saveTag can still convert it.
-            Dim tag_Track As String = nnn.Tag.Track
+            Dim tag_Track As String = tagFile.Tag.Track
             If Not String.IsNullOrEmpty(tag_Track) Then
                 sTag.Track = tag_Track
             Else
                 sTag.Track = ""
             End If
 
-            Dim tag_Year As String = nnn.Tag.Year
+            Dim tag_Year As String = tagFile.Tag.Year
             If Not String.IsNullOrEmpty(tag_Year) Then
                 sTag.Year = tag_Year
             Else
                 sTag.Year = ""
             End If
 
-            Dim tag_Genre As String = nnn.Tag.FirstGenre
+            Dim tag_Genre As String = tagFile.Tag.FirstGenre
             If Not String.IsNullOrEmpty(tag_Genre) Then
                 sTag.Genre = tag_Genre
             Else
@@ -152,35 +152,35 @@ Public Class cTag
                             APETag.Tag.Year = CUInt(sTag.Year)
                             APETag.Save()
                         Case ".flac"
-                            Dim APETag As TagLib.Flac.File = TagLib.File.Create(strFileName)
-                            APETag.Tag.Album = sTag.Album
-                            APETag.Tag.Performers = New String() {sTag.Artist}
-                            APETag.Tag.Comment = sTag.Comment
-                            APETag.Tag.Genres = New String() {sTag.Genre}
-                            APETag.Tag.Track = CUInt(sTag.Track)
-                            APETag.Tag.Title = sTag.Title
-                            APETag.Tag.Year = CUInt(sTag.Year)
-                            APETag.Save()
+                            Dim FLACTag As TagLib.Flac.File = TagLib.File.Create(strFileName)
+                            FLACTag.Tag.Album = sTag.Album
+                            FLACTag.Tag.Performers = New String() {sTag.Artist}
+                            FLACTag.Tag.Comment = sTag.Comment
+                            FLACTag.Tag.Genres = New String() {sTag.Genre}
+                            FLACTag.Tag.Track = CUInt(sTag.Track)
+                            FLACTag.Tag.Title = sTag.Title
+                            FLACTag.Tag.Year = CUInt(sTag.Year)
+                            FLACTag.Save()
                         Case ".wv"
-                            Dim APETag As TagLib.WavPack.File = TagLib.File.Create(strFileName)
-                            APETag.Tag.Album = sTag.Album
-                            APETag.Tag.Performers = New String() {sTag.Artist}
-                            APETag.Tag.Comment = sTag.Comment
-                            APETag.Tag.Genres = New String() {sTag.Genre}
-                            APETag.Tag.Track = CUInt(sTag.Track)
-                            APETag.Tag.Title = sTag.Title
-                            APETag.Tag.Year = CUInt(sTag.Year)
-                            APETag.Save()
+                            Dim WVTag As TagLib.WavPack.File = TagLib.File.Create(strFileName)
+                            WVTag.Tag.Album = sTag.Album
+                            WVTag.Tag.Performers = New String() {sTag.Artist}
+                            WVTag.Tag.Comment = sTag.Comment
+                            WVTag.Tag.Genres = New String() {sTag.Genre}
+                            WVTag.Tag.Track = CUInt(sTag.Track)
+                            WVTag.Tag.Title = sTag.Title
+                            WVTag.Tag.Year = CUInt(sTag.Year)
+                            WVTag.Save()
                         Case ".mpc"
-                            Dim APETag As TagLib.MusePack.File = TagLib.File.Create(strFileName)
-                            APETag.Tag.Album = sTag.Album
-                            APETag.Tag.Performers = New String() {sTag.Artist}
-                            APETag.Tag.Comment = sTag.Comment
-                            APETag.Tag.Genres = New String() {sTag.Genre}
-                            APETag.Tag.Track = CUInt(sTag.Track)
-                            APETag.Tag.Title = sTag.Title
-                            APETag.Tag.Year = CUInt(sTag.Year)
-                            APETag.Save()
+                            Dim MPCTag As TagLib.MusePack.File = TagLib.File.Create(strFileName)
+                            MPCTag.Tag.Album = sTag.Album
+                            MPCTag.Tag.Performers = New String() {sTag.Artist}
+                            MPCTag.Tag.Comment = sTag.Comment
+                            MPCTag.Tag.Genres = New String() {sTag.Genre}
+                            MPCTag.Tag.Track = CUInt(sTag.Track)
+                            MPCTag.Tag.Title = sTag.Title
+                            MPCTag.Tag.Year = CUInt(sTag.Year)
+                            MPCTag.Save()
                         Case ".mp4", ".m4a", ".m4b"
                             Dim MP4Tag As TagLib.Mpeg4.File = TagLib.File.Create(strFileName)
                             MP4Tag.Tag.Album = sTag.Album
@@ -193,15 +193,15 @@ Public Class cTag
                             MP4Tag.Save()
                         Case ".aac"
                             ' Only this branch passes an explicit ReadStyle to TagLib.
-                            Dim MP4Tag As TagLib.Aac.File = TagLib.File.Create(strFileName, TagLib.ReadStyle.Average)
-                            MP4Tag.Tag.Album = sTag.Album
-                            MP4Tag.Tag.Performers = New String() {sTag.Artist}
-                            MP4Tag.Tag.Comment = sTag.Comment
-                            MP4Tag.Tag.Genres = New String() {sTag.Genre}
-                            MP4Tag.Tag.Track = CUInt(sTag.Track)
-                            MP4Tag.Tag.Title = sTag.Title
-                            MP4Tag.Tag.Year = CUInt(sTag.Year)
-                            MP4Tag.Save()
+                            Dim AACTag As TagLib.Aac.File = TagLib.File.Create(strFileName, TagLib.ReadStyle.Average)
+                            AACTag.Tag.Album = sTag.Album
+                            AACTag.Tag.Performers = New String() {sTag.Artist}
+                            AACTag.Tag.Comment = sTag.Comment
+                            AACTag.Tag.Genres = New String() {sTag.Genre}
+                            AACTag.Tag.Track = CUInt(sTag.Track)
+                            AACTag.Tag.Title = sTag.Title
+                            AACTag.Tag.Year = CUInt(sTag.Year)
+                            AACTag.Save()
                         Case ".wma"
                             Dim ASFTag As TagLib.Asf.File = TagLib.File.Create(strFileName)
                             ASFTag.Tag.Album = sTag.Album
