@@ -87,7 +87,7 @@ Implements IPrePlugin
         On Error GoTo err
         ' The source path is quoted so paths with spaces stay one argument; the tool works on
         ' sFile and dFile is not used.
-        Dim strCommand As String = My.Application.Info.DirectoryPath & "\" & "Tools" & "\normalize.exe " & CreateOGGRule() & " " & Chr(34) & sFile & Chr(34)
+        Dim strCommand As String = My.Application.Info.DirectoryPath & "\" & "Tools" & "\normalize.exe " & CreateNormalizeRule() & " " & Chr(34) & sFile & Chr(34)
         ' Wait = True blocks until normalize.exe exits; its exit code is not checked.
         Call Shell(strCommand, AppWinStyle.Hide, True)
         'Return a good return code to the caller
@@ -124,7 +124,7 @@ Implements IPrePlugin
     ''' Creates the options for normalize.exe
     ''' </summary>
     ''' <returns>normalize options</returns>
-    Private Function CreateOGGRule() As String
+    Private Function CreateNormalizeRule() As String
         Dim strRule As String = ""
         Dim iniReader As New gx_iniReader.iniReader
         ' The percent is read on every call, so a saved change applies to the next file.
