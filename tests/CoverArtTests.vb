@@ -1,4 +1,4 @@
-' The Last.fm cover-art add-in (019) against the stub server (stubs/server).
+' The Last.fm cover-art add-in (gxCoverArt.LastFM) against the stub server (stubs/server).
 Public Class CoverArtTests
 
     Function Lookup(ByVal artist As String, ByVal album As String) As AddIns.Interfaces.ICoverArt.AlbumInfo

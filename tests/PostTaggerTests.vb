@@ -1,4 +1,4 @@
-' The post tagger (011) against the stub server (stubs/server), and its tag class cTag.
+' The post tagger (gx_postTagger) against the stub server (stubs/server), and its tag class cTag.
 Public Class PostTaggerTests
 
     Function MakeAudio(ByVal name As String, ByVal artist As String, ByVal title As String) As String
