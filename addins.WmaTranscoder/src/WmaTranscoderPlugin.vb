@@ -43,8 +43,6 @@ Public Class WmaTranscoderPlugin
         ' the 32768 bytes requested on each read.
         ReDim data(32768)
         Dim handle_wma As Integer
-        Dim sPath As String = My.Application.Info.DirectoryPath
-        Dim Value = ""
         Dim ToFileName = dFile
 
         If (Not BassNet.isRegistered) Then
