@@ -43,7 +43,6 @@ Public Class WmaTranscoderPlugin
         ' the 32768 bytes requested on each read.
         ReDim data(32768)
         Dim handle_wma As Integer
-        Dim ToFileName = dFile
 
         If (Not BassNet.isRegistered) Then
             Return (False)
@@ -83,9 +82,9 @@ Public Class WmaTranscoderPlugin
 
         If My.Settings.WMA_VBR = True Then
             If My.Settings.WMA_Mono = True Then
-                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 1, 131072, vbrBitrate, ToFileName)
+                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 1, 131072, vbrBitrate, dFile)
             Else
-                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 2, 131072, vbrBitrate, ToFileName)
+                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 2, 131072, vbrBitrate, dFile)
             End If
         End If
 
@@ -93,9 +92,9 @@ Public Class WmaTranscoderPlugin
         ' used. When neither is set, handle_wma stays 0.
         If My.Settings.WMA_CBR = True Then
             If My.Settings.WMA_Mono = True Then
-                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 1, 131072, My.Settings.WMA_CBRBitrates, ToFileName)
+                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 1, 131072, My.Settings.WMA_CBRBitrates, dFile)
             Else
-                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 2, 131072, My.Settings.WMA_CBRBitrates, ToFileName)
+                handle_wma = BassWma.BASS_WMA_EncodeOpenFile(My.Settings.WMA_Frequency, 2, 131072, My.Settings.WMA_CBRBitrates, dFile)
             End If
         End If
 
