@@ -46,7 +46,7 @@ Public Class OpusFormatPlugin
         Dim sDir As String = My.Application.Info.DirectoryPath()
         ' Paths are quoted so names with spaces stay single arguments. The encoder must sit in the
         ' Encoder folder under the application directory.
-        Dim sCmd As String = CreateOGGRule() + " """ + sFile + """ """ + dFile + """"
+        Dim sCmd As String = CreateOpusRule() + " """ + sFile + """ """ + dFile + """"
         ' This blocks until the encoder exits; an exit code other than 0 gives False.
         Dim p As Process = Process.Start(New ProcessStartInfo(sDir + "\Encoder\opusenc.exe", sCmd) With {.WindowStyle = ProcessWindowStyle.Hidden})
         p.WaitForExit()
@@ -80,7 +80,7 @@ Ende:
     ''' Builds encoder options from My.Settings. Each rate-mode flag is tested separately, so
     ''' several can be emitted together.
     ''' </summary>
-    Private Function CreateOGGRule() As String
+    Private Function CreateOpusRule() As String
         Dim sRule = ""
         With My.Settings
 
