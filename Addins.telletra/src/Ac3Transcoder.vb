@@ -44,7 +44,7 @@ Public Class Ac3Transcoder
         Dim AppPath As String = My.Application.Info.DirectoryPath
         ' Both paths are wrapped in double quotes so paths containing spaces reach the encoder as
         ' single arguments.
-        Dim FormName As String = CreateFlacRules() & " """ & sFile & """ """ & dFile & """"
+        Dim FormName As String = CreateAftenArguments() & " """ & sFile & """ """ & dFile & """"
         ' This call blocks until the hidden encoder exits; destFile is complete only after it
         ' returns, and an exit code other than 0 gives False.
         Dim p As Process = Process.Start(New ProcessStartInfo(AppPath & "\Encoder\aften\aften.exe", FormName) With {.WindowStyle = ProcessWindowStyle.Hidden})
@@ -74,8 +74,8 @@ Public Class Ac3Transcoder
         Return "AC3 Audio Codec (AC3)"
     End Function
 
-    Private Function CreateFlacRules() As String
-        CreateFlacRules = ""
+    Private Function CreateAftenArguments() As String
+        CreateAftenArguments = ""
         ' The bitrate is looked up even when it will not be used.
         Dim Bitrate As String = GetBitrate(My.Settings.CBR)
 
@@ -83,9 +83,9 @@ Public Class Ac3Transcoder
         ' CBR = 9 gives " -b 128 ".
         Select Case My.Settings.Mode
             Case 1
-                CreateFlacRules += " -b " & Bitrate & " "
+                CreateAftenArguments += " -b " & Bitrate & " "
             Case Else
-                CreateFlacRules += " -q " & My.Settings.Quality & " "
+                CreateAftenArguments += " -q " & My.Settings.Quality & " "
         End Select
     End Function
 
