@@ -44,10 +44,10 @@ Public Class Ac3Transcoder
         Dim AppPath As String = My.Application.Info.DirectoryPath
         ' Both paths are wrapped in double quotes so paths containing spaces reach the encoder as
         ' single arguments.
-        Dim FormName As String = CreateAftenArguments() & " """ & sFile & """ """ & dFile & """"
-        ' This call blocks until the hidden encoder exits; destFile is complete only after it
+        Dim Arguments As String = CreateAftenArguments() & " """ & sFile & """ """ & dFile & """"
+        ' This call blocks until the hidden encoder exits; dFile is complete only after it
         ' returns, and an exit code other than 0 gives False.
-        Dim p As Process = Process.Start(New ProcessStartInfo(AppPath & "\Encoder\aften\aften.exe", FormName) With {.WindowStyle = ProcessWindowStyle.Hidden})
+        Dim p As Process = Process.Start(New ProcessStartInfo(AppPath & "\Encoder\aften\aften.exe", Arguments) With {.WindowStyle = ProcessWindowStyle.Hidden})
         p.WaitForExit()
         processFile = (p.ExitCode = 0)
     End Function
