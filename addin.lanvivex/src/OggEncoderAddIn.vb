@@ -86,14 +86,14 @@ Public Class OggEncoderAddIn
         ' set, the string stays empty and the encoder uses its defaults.
         Dim regelstring As String = ""
         If My.Settings.VBR = True Then
-            regelstring += " -m " & CType(My.Settings.MinBitrate, String) & " -M " & CType(My.Settings.MaxBitrate, String) & " "
+            regelstring += " -m " & My.Settings.MinBitrate & " -M " & My.Settings.MaxBitrate & " "
         End If
         If My.Settings.CBR = True Then
 
-            regelstring += " -b " & CType(My.Settings.Bitrate, String) & " "
+            regelstring += " -b " & My.Settings.Bitrate & " "
         End If
         If My.Settings.Quality = True Then
-            regelstring += " -q " & CType(My.Settings.QualityBitrate, String) & " "
+            regelstring += " -q " & My.Settings.QualityBitrate & " "
             ' Managed only counts together with Quality.
             If My.Settings.Managed Then
                 regelstring += " --managed "
