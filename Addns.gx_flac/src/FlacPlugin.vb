@@ -108,7 +108,7 @@ Public Class FlacPlugin
         'Check For M-
         If My.Settings.FLAC_TryModSide = True Then Rules = Rules & " -m "
 
-        'Compressionlevel 1 - 9
+        'Compressionlevel 0 - 8
         Rules = Rules & " -" & My.Settings.FLACCompression & " "
 
         Return Rules
