@@ -62,10 +62,7 @@ Public Class WavPackPlugin
         ' it still run, so other conversions keep their encoders.
         Dim p As Process = Process.Start(New ProcessStartInfo(appPath & "\Encoder\wavpack.exe", cmd1) With {.WindowStyle = ProcessWindowStyle.Hidden})
         p.WaitForExit()
-        Dim myProcesslist As Process() = {p}
-        For Each p In myProcesslist
-            If Not p.HasExited Then p.Kill()
-        Next
+        If Not p.HasExited Then p.Kill()
 
         ' An exit code other than 0 means the encoder failed.
         Return p.ExitCode = 0
