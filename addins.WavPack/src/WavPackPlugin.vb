@@ -40,7 +40,7 @@ Public Class WavPackPlugin
         ' Any runtime error jumps to the label and leaves the function with the default return
         ' value False.
         On Error GoTo err_processfile
-        Dim cmd1, cmd2, appPath As String
+        Dim cmd1, appPath As String
 
         cmd1 = ""
         appPath = My.Application.Info.DirectoryPath
