@@ -46,8 +46,8 @@ Public Class WavPackPlugin
         appPath = My.Application.Info.DirectoryPath
 
         If FileExists(dFile) Then
-            Dim val As Windows.Forms.DialogResult = MsgBox("Overwrite existing file?", vbYesNo, "Question")
-            If val = Windows.Forms.DialogResult.No Then
+            Dim val As MsgBoxResult = MsgBox("Overwrite existing file?", vbYesNo, "Question")
+            If val = MsgBoxResult.No Then
                 ' Declining the prompt returns False, and the existing file is left untouched.
                 Exit Function
             Else
