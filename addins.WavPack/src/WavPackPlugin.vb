@@ -75,8 +75,8 @@ err_processfile:
     ''' FileInfo.Exists is False for a directory, so only an existing file triggers the overwrite
     ''' prompt.
     ''' </summary>
-    Private Function FileExists(ByVal mstr As String) As Boolean
-        Dim mInfo As New System.IO.FileInfo(mstr)
+    Private Function FileExists(ByVal fileName As String) As Boolean
+        Dim mInfo As New System.IO.FileInfo(fileName)
 
         Return mInfo.Exists
     End Function
