@@ -40,14 +40,14 @@ Public Class WavPackPlugin
         ' Any runtime error jumps to the label and leaves the function with the default return
         ' value False.
         On Error GoTo err_processfile
-        Dim cmd1, cmd2, appPath As String
+        Dim cmd1, appPath As String
 
         cmd1 = ""
         appPath = My.Application.Info.DirectoryPath
 
         If FileExists(dFile) Then
-            Dim val As Windows.Forms.DialogResult = MsgBox("Overwrite existing file?", vbYesNo, "Question")
-            If val = Windows.Forms.DialogResult.No Then
+            Dim val As MsgBoxResult = MsgBox("Overwrite existing file?", vbYesNo, "Question")
+            If val = MsgBoxResult.No Then
                 ' Declining the prompt returns False, and the existing file is left untouched.
                 Exit Function
             Else
@@ -62,10 +62,7 @@ Public Class WavPackPlugin
         ' it still run, so other conversions keep their encoders.
         Dim p As Process = Process.Start(New ProcessStartInfo(appPath & "\Encoder\wavpack.exe", cmd1) With {.WindowStyle = ProcessWindowStyle.Hidden})
         p.WaitForExit()
-        Dim myProcesslist As Process() = {p}
-        For Each p In myProcesslist
-            If Not p.HasExited Then p.Kill()
-        Next
+        If Not p.HasExited Then p.Kill()
 
         ' An exit code other than 0 means the encoder failed.
         Return p.ExitCode = 0
@@ -78,8 +75,8 @@ err_processfile:
     ''' FileInfo.Exists is False for a directory, so only an existing file triggers the overwrite
     ''' prompt.
     ''' </summary>
-    Private Function FileExists(ByVal mstr As String) As Boolean
-        Dim mInfo As New System.IO.FileInfo(mstr)
+    Private Function FileExists(ByVal fileName As String) As Boolean
+        Dim mInfo As New System.IO.FileInfo(fileName)
 
         Return mInfo.Exists
     End Function
