@@ -159,7 +159,7 @@ Public Class tagHelper
                     ' False before Save runs, so the file on disk is left unchanged. "7"
                     ' becomes 7.
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".ape"
@@ -172,7 +172,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".flac"
@@ -182,7 +182,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".wv"
@@ -192,7 +192,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".mpc"
@@ -202,7 +202,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".mp4", ".m4a", ".m4b"
@@ -212,7 +212,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".aac"
@@ -224,7 +224,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".wma"
@@ -234,7 +234,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".ogg"
@@ -244,7 +244,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".wav"
@@ -254,7 +254,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case Else
@@ -265,7 +265,7 @@ Public Class tagHelper
                         sFile.Tag.Comment = sTag.Comment
                         sFile.Tag.Genres = {sTag.Genre}
                         sFile.Tag.Track = CType(sTag.Track, UInteger)
-                        sFile.Tag.Title = CType(sTag.Title, String)
+                        sFile.Tag.Title = sTag.Title
                         sFile.Tag.Year = CType(sTag.Year, UInteger)
                         sFile.Save()
                     Catch ex As Exception
