@@ -305,8 +305,7 @@ Public Class tagHelper
             ' The list holds every picture so far. Assigning it to Pictures replaces the tag's
             ' whole picture list, so the file ends with all the images.
             piList.Add(piFrontCover)
-            Dim pics As TagLib.IPicture() = piList.ToArray()
-            sFile.Tag.Pictures = pics
+            sFile.Tag.Pictures = piList.ToArray()
             sFile.Save()
         Next
         sFile.Save()
