@@ -298,13 +298,13 @@ Public Class tagHelper
             si.i.Save(msImage, Drawing.Imaging.ImageFormat.Jpeg)
             ' The frame is built from the raw JPEG bytes and is assigned through IPicture, so
             ' it is set on whatever tag Create returns.
-            Dim piFrontCover As New TagLib.Id3v2.AttachedPictureFrame(New TagLib.Picture(New TagLib.ByteVector(msImage.ToArray())))
+            Dim piFrame As New TagLib.Id3v2.AttachedPictureFrame(New TagLib.Picture(New TagLib.ByteVector(msImage.ToArray())))
 
-            piFrontCover.MimeType = "image/jpeg"
-            piFrontCover.Type = si.type
+            piFrame.MimeType = "image/jpeg"
+            piFrame.Type = si.type
             ' The list holds every picture so far. Assigning it to Pictures replaces the tag's
             ' whole picture list, so the file ends with all the images.
-            piList.Add(piFrontCover)
+            piList.Add(piFrame)
             sFile.Tag.Pictures = piList.ToArray()
             sFile.Save()
         Next
