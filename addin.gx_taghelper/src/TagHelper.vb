@@ -282,8 +282,7 @@ Public Class tagHelper
     ''' This returns a new empty list on every call and never opens strFile.
     ''' </summary>
     Public Function GetAllImages(ByVal strFile As String) As List(Of SongPic)
-        Dim imagesOut As New List(Of SongPic)
-        Return imagesOut
+        Return New List(Of SongPic)
     End Function
 
     Public Function SaveAllImages(ByVal strFile As String, ByVal _Images As List(Of SongPic)) As Boolean
