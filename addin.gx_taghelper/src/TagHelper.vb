@@ -159,7 +159,7 @@ Public Class tagHelper
                     ' False before Save runs, so the file on disk is left unchanged. "7"
                     ' becomes 7.
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".ape"
@@ -172,7 +172,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".flac"
@@ -182,7 +182,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".wv"
@@ -192,7 +192,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".mpc"
@@ -202,7 +202,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".mp4", ".m4a", ".m4b"
@@ -212,7 +212,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".aac"
@@ -224,7 +224,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".wma"
@@ -234,7 +234,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".ogg"
@@ -244,7 +244,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case ".wav"
@@ -254,7 +254,7 @@ Public Class tagHelper
                     sFile.Tag.Comment = sTag.Comment
                     sFile.Tag.Genres = {sTag.Genre}
                     sFile.Tag.Track = CType(sTag.Track, UInteger)
-                    sFile.Tag.Title = CType(sTag.Title, String)
+                    sFile.Tag.Title = sTag.Title
                     sFile.Tag.Year = CType(sTag.Year, UInteger)
                     sFile.Save()
                 Case Else
@@ -265,7 +265,7 @@ Public Class tagHelper
                         sFile.Tag.Comment = sTag.Comment
                         sFile.Tag.Genres = {sTag.Genre}
                         sFile.Tag.Track = CType(sTag.Track, UInteger)
-                        sFile.Tag.Title = CType(sTag.Title, String)
+                        sFile.Tag.Title = sTag.Title
                         sFile.Tag.Year = CType(sTag.Year, UInteger)
                         sFile.Save()
                     Catch ex As Exception
@@ -282,8 +282,7 @@ Public Class tagHelper
     ''' This returns a new empty list on every call and never opens strFile.
     ''' </summary>
     Public Function GetAllImages(ByVal strFile As String) As List(Of SongPic)
-        Dim imagesOut As New List(Of SongPic)
-        Return imagesOut
+        Return New List(Of SongPic)
     End Function
 
     Public Function SaveAllImages(ByVal strFile As String, ByVal _Images As List(Of SongPic)) As Boolean
@@ -298,15 +297,14 @@ Public Class tagHelper
             si.i.Save(msImage, Drawing.Imaging.ImageFormat.Jpeg)
             ' The frame is built from the raw JPEG bytes and is assigned through IPicture, so
             ' it is set on whatever tag Create returns.
-            Dim piFrontCover As New TagLib.Id3v2.AttachedPictureFrame(New TagLib.Picture(New TagLib.ByteVector(msImage.ToArray())))
+            Dim piFrame As New TagLib.Id3v2.AttachedPictureFrame(New TagLib.Picture(New TagLib.ByteVector(msImage.ToArray())))
 
-            piFrontCover.MimeType = "image/jpeg"
-            piFrontCover.Type = si.type
+            piFrame.MimeType = "image/jpeg"
+            piFrame.Type = si.type
             ' The list holds every picture so far. Assigning it to Pictures replaces the tag's
             ' whole picture list, so the file ends with all the images.
-            piList.Add(piFrontCover)
-            Dim pics As TagLib.IPicture() = piList.ToArray()
-            sFile.Tag.Pictures = pics
+            piList.Add(piFrame)
+            sFile.Tag.Pictures = piList.ToArray()
             sFile.Save()
         Next
         sFile.Save()
